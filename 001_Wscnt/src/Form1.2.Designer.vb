@@ -1,0 +1,57 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button3a As System.Windows.Forms.Button
+    Friend WithEvents TextBox6a As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox4a As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox2_a As System.Windows.Forms.TextBox
+    Friend WithEvents Button9a As System.Windows.Forms.Button
+    Friend WithEvents Label1c As System.Windows.Forms.Label
+    Friend WithEvents Label1b As System.Windows.Forms.Label
+    Friend WithEvents Label1a As System.Windows.Forms.Label
+    Friend WithEvents Button8b As System.Windows.Forms.Button
+    Friend WithEvents TextBox2_b As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox4b As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox_ax As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_ay As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_yc As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_xc As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_yb As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_xb As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox4xc As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox4yc As System.Windows.Forms.CheckBox
+    Friend WithEvents NumericUpDown_xc As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown_yc As System.Windows.Forms.NumericUpDown
+    Friend WithEvents TextBox_sxc As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_dxc As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_syc As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_dyc As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox4xb As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox4yb As System.Windows.Forms.CheckBox
+    Friend WithEvents NumericUpDown_xb As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown_yb As System.Windows.Forms.NumericUpDown
+    Friend WithEvents TextBox_sxb As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_dxb As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_syb As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_dyb As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents TextBox_ya As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_xa As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox7 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBoxP4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxP3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxP2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxP1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+End Class

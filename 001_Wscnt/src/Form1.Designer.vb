@@ -1,0 +1,52 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents TextBox1c As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox1b As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox1a As System.Windows.Forms.TextBox
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents Button1c As System.Windows.Forms.Button
+    Friend WithEvents Button1b As System.Windows.Forms.Button
+    Friend WithEvents Button1a As System.Windows.Forms.Button
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents TextBox1_a As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox1_b As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents HScrollBar1a As System.Windows.Forms.HScrollBar
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents HScrollBar1b As System.Windows.Forms.HScrollBar
+    Friend WithEvents HScrollBar1 As System.Windows.Forms.HScrollBar
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button_stop As System.Windows.Forms.Button
+    Friend WithEvents Button_exit As System.Windows.Forms.Button
+    Friend WithEvents Button_draw As System.Windows.Forms.Button
+    Friend WithEvents TextBox_x As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_dya As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_dxa As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_wy As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_wx As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_y As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_sxa As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_sya As System.Windows.Forms.TextBox
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents NumericUpDown_ya As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown_xa As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown_N As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown_L As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ComboBoxF As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxS As System.Windows.Forms.ComboBox
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Button8a As System.Windows.Forms.Button
+    Friend WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents CheckBox4xa As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox4ya As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox6a As System.Windows.Forms.CheckBox
+    Friend WithEvents NumericUpDown5 As System.Windows.Forms.NumericUpDown
+End Class

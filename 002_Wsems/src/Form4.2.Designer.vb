@@ -1,0 +1,55 @@
+Partial Class Form4
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel6 As Panel
+    Friend WithEvents Panel8 As Panel
+    Friend WithEvents Label75 As Label
+    Friend WithEvents Label74 As Label
+    Friend WithEvents Label73 As Label
+    Friend WithEvents Label53 As Label
+    Friend WithEvents Label42 As Label
+    Friend WithEvents TextBox_I1 As TextBox
+    Friend WithEvents Label35 As Label
+    Friend WithEvents Label38 As Label
+    Friend WithEvents TextBox_I3 As TextBox
+    Friend WithEvents TextBox_I2 As TextBox
+    Friend WithEvents Label36 As Label
+    Friend WithEvents Panel7 As Panel
+    Friend WithEvents Label72 As Label
+    Friend WithEvents Label71 As Label
+    Friend WithEvents Label70 As Label
+    Friend WithEvents Label69 As Label
+    Friend WithEvents Label68 As Label
+    Friend WithEvents TextBox_G2 As TextBox
+    Friend WithEvents Label16 As Label
+    Friend WithEvents ListBox_G3 As ListBox
+    Friend WithEvents NumericUpDown_G5 As NumericUpDown
+    Friend WithEvents Label2 As Label
+    Friend WithEvents NumericUpDown_G4 As NumericUpDown
+    Friend WithEvents Label1 As Label
+    Friend WithEvents NumericUpDown_G1 As NumericUpDown
+    Friend WithEvents ListBox_I4 As ListBox
+    Friend WithEvents ListBox_Ic As ListBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents TextBox_Ib As TextBox
+    Friend WithEvents Label94 As Label
+    Friend WithEvents Label93 As Label
+    Friend WithEvents Label92 As Label
+    Friend WithEvents Label91 As Label
+    Friend WithEvents Label90 As Label
+    Friend WithEvents Label89 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents TextBox_Ia As TextBox
+    Friend WithEvents TextBox_I9 As TextBox
+    Friend WithEvents TextBox_I8 As TextBox
+    Friend WithEvents TextBox_I7 As TextBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents TextBox_I6 As TextBox
+    Friend WithEvents TextBox_I5 As TextBox
+    Friend WithEvents Button_Return As Button
+    Friend WithEvents Save As Button
+    Friend WithEvents Run As Button
+    Friend WithEvents Label54 As Label
+End Class
