@@ -409,7 +409,7 @@ Partial Public Class Form1
         ' Otherwise it keeps its start folder.
         If TextBox1a.Text <> "" Then
             If File.Exists(TextBox1a.Text) Then
-                Dim kt = Path.GetDirectoryName(TextBox1a.Text)
+                Dim kt = IO.Path.GetDirectoryName(TextBox1a.Text)
                 DirListBox1.Path = kt
             End If
         End If
