@@ -1,0 +1,2 @@
+Public Class Form8
+End Class
