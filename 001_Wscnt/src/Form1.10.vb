@@ -349,9 +349,9 @@ L0:     DriveListBox1.Drive = DirListBox1.Path  '　不正ドライブ選択の�
         Dim n = Len(FileListBox1.Path)
 
         Dim filename1 As String
-        ' A root path such as "C:\" already ends in a backslash, so "C:\" with "a.dat" gives
+        ' A root path such as "C:\" already ends in a separator, so "C:\" with "a.dat" gives
         ' "C:\a.dat", while "C:\data" gives "C:\data\a.dat".
-        If Mid(FileListBox1.Path, n, 1) = "\" Then
+        If Mid(FileListBox1.Path, n, 1) = IO.Path.DirectorySeparatorChar Then
             filename1 = FileListBox1.Path & FileListBox1.FileName
         Else
             filename1 = FileListBox1.Path & "\" & FileListBox1.FileName

@@ -30,11 +30,11 @@ Partial Public Class Form1
 
         ' Fcap becomes the last folder name of the startup path and is used below to build the
         ' companion window titles. For "C:\a\run1" (length 9) the scan finds "\" at position 5
-        ' when kp1 is 4, and Mid(CurDir, 6, 4) gives "run1". The last character is never examined.
-        ' With no backslash before it, Fcap keeps its previous value.
+        ' when kp1 is 4, and Mid(CurDir, 6, 4) gives "run1" ("/" on Linux). The last character is
+        ' never examined. With no separator before it, Fcap keeps its previous value.
         klng = Len(CurDir)
         For kp1 = 1 To klng - 1
-            If Mid(CurDir, klng - kp1, 1) = "\" Then
+            If Mid(CurDir, klng - kp1, 1) = IO.Path.DirectorySeparatorChar Then
                 Fcap = Mid(CurDir, klng - kp1 + 1, kp1)
                 Exit For
             End If
@@ -58,9 +58,9 @@ Partial Public Class Form1
             K = K + 1
         Next
 
-        ' Numeric arguments are normalised to whole-number text. CInt rounds half to even, so
-        ' "2.5" becomes "2" and "3.5" becomes "4". Text that does not convert leaves the raw
-        ' argument in place.
+        ' Numeric arguments are normalised to number text, whole numbers except the tick step st(4).
+        ' CInt rounds half to even, so "2.5" becomes "2" and "3.5" becomes "4". Text that does not
+        ' convert leaves the raw argument in place.
         If st(3) = "0" Then
         Else
             st(3) = CInt(st(3)).ToString("#0")
@@ -68,7 +68,7 @@ Partial Public Class Form1
 
         If st(4) = "0" Then
         Else
-            st(4) = CInt(st(4)).ToString("#0")
+            st(4) = CSng(st(4)).ToString()
         End If
 
         If st(5) = "0" Then
@@ -437,7 +437,7 @@ Partial Public Class Form1
         If st(4) = "0" Or CSng(st(4)) >= 1.0 Then
             ' bsti grows by one for each tenfold drop of the step passed in st(4). "0" (not given)
             ' or 1 and above gives 0, from 0.1 gives 1, from 0.01 gives 2, and anything smaller,
-            ' negatives included, gives 3. st(4) holds the text already rounded by CInt above.
+            ' negatives included, gives 3.
             ' Every mode copies bsti into all four NumericUpDown_x?/_y? boxes.
             bsti = 0
         ElseIf CSng(st(4)) >= 0.1 Then
@@ -2544,7 +2544,7 @@ Partial Public Class Form1
             Label1a_Click(Label1a, Nothing)
 
             TextBox1a.Text = CurDir & "\i_z135.out"
-            TextBox6a.Text = CurDir & "\m_z045.out"
+            TextBox6a.Text = CurDir & "\m_z135.out"
             TextBox_xa.Text = "r-axis"
             TextBox_ya.Text = "z-axis"
             CheckBox5a.Checked = False 'staticψa'
@@ -2662,7 +2662,7 @@ Partial Public Class Form1
             Label1a_Click(Label1a, Nothing)
 
             TextBox1a.Text = CurDir & "\a_z135.out"
-            TextBox6a.Text = CurDir & "\m_z045.out"
+            TextBox6a.Text = CurDir & "\m_z135.out"
             TextBox_xa.Text = "r-axis"
             TextBox_ya.Text = "z-axis"
             CheckBox5a.Checked = False 'staticψa'

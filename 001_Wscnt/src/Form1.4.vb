@@ -12,13 +12,13 @@ Partial Public Class Form1
     Private Sub Button_exit_Click(sender As Object, e As EventArgs) Handles Button_exit.Click
         Dim n1 As Integer
         Dim wpath, fpath As String
-        ' Searches backwards for the last backslash to get the program's folder. For "C:\a\b.exe"
+        ' Searches backwards for the last separator to get the program's folder. For "C:\a\b.exe"
         ' the backslash is at position 5, so fpath becomes "C:\a\wscnt.pth". If the path has no
-        ' backslash, fpath stays Nothing.
+        ' separator, fpath stays Nothing.
         wpath = System.Reflection.Assembly.GetExecutingAssembly().Location
         n1 = Len(wpath)
         For i = 1 To n1 - 1
-            If Mid(wpath, n1 - i, 1) = "\" Then
+            If Mid(wpath, n1 - i, 1) = IO.Path.DirectorySeparatorChar Then
                 fpath = Mid(wpath, 1, n1 - i - 1) + "\wscnt.pth"
                 Exit For
             End If

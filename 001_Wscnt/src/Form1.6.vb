@@ -55,10 +55,10 @@ Partial Public Class Form1
         Cursor.Current = Cursors.WaitCursor
         l = Len(ff)
         Dim fnpath As String
-        ' Scans right to left for the last backslash and puts "\wscnt.pth" after the folder part.
+        ' Scans right to left for the last separator and puts "\wscnt.pth" after the folder part.
         ' Example: "...\bin\tool.exe" gives "...\bin\wscnt.pth".
         For i As Integer = 1 To l - 1
-            If Mid(ff, l - i, 1) = "\" Then
+            If Mid(ff, l - i, 1) = IO.Path.DirectorySeparatorChar Then
                 fnpath = Mid(ff, 1, l - i - 1) + "\wscnt.pth"
                 Exit For
             End If
@@ -191,13 +191,14 @@ Partial Public Class Form1
         ' and the handler stops.
         If nx <= 1 Or ny <= 1 Then
             ncnt = TextBox4.Text
+            EableAllButtons()
             Return
         End If
 
         Setup1()
         ' A zero width means nothing can be drawn. The skip flag is set and the step falls back to
         ' the last requested one, never below 1.
-        If wx * wy = 0 Then kskp = 1 : ncnt = Math.Max(ncnt0, 1) : Return
+        If wx * wy = 0 Then kskp = 1 : ncnt = Math.Max(ncnt0, 1) : EableAllButtons() : Return
         TextBoxP1.Text = 0
         TextBoxP2.Text = 0
 
@@ -334,7 +335,7 @@ Partial Public Class Form1
                     sx = CDbl(TextBox_sxc.Text) * CDbl(TextBox_ax.Text) * CDbl(TextBox_1.Text)
                     sx0 = CDbl(TextBox_sxc.Text) * CDbl(TextBox_ax.Text) * CDbl(TextBox_1.Text) + wx
                 End If
-                If CheckBox4yc.Checked Then
+                If CheckBox4yc.CheckState = CheckState.Checked Then
                     sy = CDbl(TextBox_syc.Text) * CDbl(TextBox_ay.Text) * CDbl(TextBox_1.Text)
                     sy0 = CDbl(TextBox_syc.Text) * CDbl(TextBox_ay.Text) * CDbl(TextBox_1.Text) + wy / 2
                 ElseIf CheckBox4yc.CheckState = CheckState.Unchecked Then
@@ -399,7 +400,7 @@ Partial Public Class Form1
                     sy = CDbl(TextBox_sxc.Text) * CDbl(TextBox_ax.Text) * CDbl(TextBox_1.Text)
                     sy0 = CDbl(TextBox_sxc.Text) * CDbl(TextBox_ax.Text) * CDbl(TextBox_1.Text) + wy
                 End If
-                If CheckBox4yc.Checked Then
+                If CheckBox4yc.CheckState = CheckState.Checked Then
                     sx = CDbl(TextBox_syc.Text) * CDbl(TextBox_ay.Text) * CDbl(TextBox_1.Text)
                     sx0 = CDbl(TextBox_syc.Text) * CDbl(TextBox_ay.Text) * CDbl(TextBox_1.Text) + wx / 2
                 ElseIf CheckBox4yc.CheckState = CheckState.Unchecked Then

@@ -80,11 +80,11 @@ Partial Public Class Form1
         Dim i As Integer = Len(path)
         Dim ppath As String = Nothing
 
-        ' Scans backwards from the next-to-last character for the last backslash and puts
+        ' Scans backwards from the next-to-last character for the last "\" or separator and puts
         ' wscnt.pth in that folder. For C:\d\r.dat (length 10) the backslash is at position 5,
         ' found at k = 5, giving C:\d\wscnt.pth.
         For k = 1 To i - 1
-            If Mid(path, i - k, 1) = "\" Then
+            If Mid(path, i - k, 1) = "\" Or Mid(path, i - k, 1) = IO.Path.DirectorySeparatorChar Then
                 ppath = Mid(path, 1, i - k - 1) + "\" + "wscnt.pth"
                 Exit For
             End If
