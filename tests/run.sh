@@ -1,0 +1,27 @@
+#!/usr/bin/env bash
+# Builds both programs, the stand-ins and the tests, then runs the tests with Mono under Xvfb
+# (a display of its own unless DISPLAY is set). Ends with a line 'N passed, N failed' and exits
+# non-zero when the build or a test fails.
+set -uo pipefail
+cd "$(dirname "$0")/.."
+export MONO_IOMAP=all
+for p in tests/*Tests/*.vbproj; do
+  dotnet build "$p" -nologo -v q -clp:ErrorsOnly || exit 1
+done
+if [ -z "${DISPLAY:-}" ]; then
+  Xvfb :97 -screen 0 1600x1000x24 >/dev/null 2>&1 &
+  xvfb=$!; trap 'kill $xvfb' EXIT; export DISPLAY=:97; sleep 2
+fi
+runner="$(dotnet nuget locals global-packages -l | sed 's/^[^:]*: *//')/xunit.runner.console/2.9.3/tools/net48"
+passed=0; failed=0
+for d in tests/*Tests; do
+  t=$(basename "$d"); b="$d/bin/Debug/net48"
+  cp "$runner"/* "$b/"
+  out=$(cd "$b" && timeout 1800 mono xunit.console.exe "$t.dll" -parallel none -noshadow 2>&1 | tee /dev/stderr)
+  line=$(grep -E "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" <<<"$out" | tail -1)
+  if [ -z "$line" ]; then failed=$((failed + 1)); continue; fi
+  read -r n e f s < <(sed -E 's/.*Total: ([0-9]+), Errors: ([0-9]+), Failed: ([0-9]+), Skipped: ([0-9]+).*/\1 \2 \3 \4/' <<<"$line")
+  passed=$((passed + n - f - s)); failed=$((failed + f + e))
+done
+echo "$passed passed, $failed failed"
+[ "$failed" -eq 0 ]
