@@ -266,9 +266,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub CheckBox6a_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox6a.CheckedChanged
-        ' CheckState is compared here with a Boolean, not with CheckState.Checked. Keep this in
-        ' mind before changing which states reach each branch.
-        If CheckBox6a.CheckState = True Then
+        If CheckBox6a.CheckState = CheckState.Checked Then
             fcs = 11
             PictureBoxA.BringToFront()
             Button3.BringToFront()
@@ -302,7 +300,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub CheckBox6b_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox6b.CheckedChanged
-        If CheckBox6b.CheckState = True Then
+        If CheckBox6b.CheckState = CheckState.Checked Then
             fcs = 12
             PictureBoxB.BringToFront()
             Button3.BringToFront()
@@ -333,7 +331,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub CheckBox6c_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox6c.CheckedChanged
-        If CheckBox6c.CheckState = True Then
+        If CheckBox6c.CheckState = CheckState.Checked Then
             fcs = 13
             PictureBoxC.BringToFront()
             Button3.BringToFront()

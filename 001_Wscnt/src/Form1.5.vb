@@ -278,7 +278,7 @@ Partial Public Class Form1
         vud1 = NumericUpDown1.Value
     End Sub
 
-    Private Sub TextBox3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TextBox3_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TextBox3.MouseDown
         Select Case e.Button
             Case Windows.Forms.MouseButtons.Right
                 ' A right click resets the highlight on the six name boxes and moves TextBox3
@@ -332,7 +332,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Panel4_Click(sender As Object, e As EventArgs)
+    Private Sub Panel4_Click(sender As Object, e As EventArgs) Handles Panel4.Click
         Me.TopMost = True
         Me.Show()
         Me.TopMost = False
@@ -443,7 +443,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' A double click resets the value to 1.
     ''' </summary>
-    Private Sub TextBox4_MouseDoubleClick(sender As Object, e As MouseEventArgs)
+    Private Sub TextBox4_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles TextBox4.MouseDoubleClick
         TextBox4.Text = "1"
     End Sub
 

@@ -667,7 +667,7 @@ Partial Public Class Form1
                 ElseIf ComboBox1.Text = "Green" Then
                     myColor1 = System.Drawing.ColorTranslator.FromHtml("Green")
                 ElseIf ComboBox1.Text = "Yellow" Then
-                    myColor1 = System.Drawing.ColorTranslator.FromHtml("White")
+                    myColor1 = System.Drawing.ColorTranslator.FromHtml("Yellow")
                 ElseIf ComboBox1.Text = "Blue" Then
                     myColor1 = System.Drawing.ColorTranslator.FromHtml("Blue")
                 ElseIf ComboBox1.Text = "White" Then

@@ -49,9 +49,9 @@ Public Class Form3
             num_col_z = 0
 
             For Each stb1 As String In strArry
-                num += 1
                 stb1 = stb1.Trim
                 If stb1 <> "" Then
+                    num += 1
                     line_t = line_t + stb1 + " "
                     line_b += stb1.PadLeft(10)
                     num_col_z += 1
@@ -70,7 +70,7 @@ Public Class Form3
                 line_t = line_t.Trim
             End If
 
-            ' num counts every split piece, including empty ones, so it is compared with the
+            ' num counts the row's values, not the empty pieces, and is compared with the
             ' previous row's count. Any difference marks the rows as uneven, and then no header is
             ' added below.
             If num0 > 0 And num <> num0 Then
