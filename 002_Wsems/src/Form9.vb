@@ -1,0 +1,35 @@
+' Viewer of a solver input/output file: its description (TextBox1), path (TextBox3) and content
+' (RichTextBox1).
+Public Class Form9
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Me.Hide()
+    End Sub
+
+    ' Copies the content; with CheckBox1 each run of spaces becomes one Tab, for a spreadsheet.
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Dim s As String = RichTextBox1.Text
+        If s = "" Then Exit Sub
+        If CheckBox1.Checked Then
+            s = System.Text.RegularExpressions.Regex.Replace(s, "(?m)^ +| +$", "")
+            s = System.Text.RegularExpressions.Regex.Replace(s, " +", vbTab)
+        End If
+        Clipboard.SetText(s)
+    End Sub
+
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        SaveFileDialog1.FileName = Fname()
+        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
+            System.IO.File.WriteAllText(SaveFileDialog1.FileName, RichTextBox1.Text, System.Text.Encoding.GetEncoding("shift_jis"))
+        End If
+    End Sub
+
+    ' Draws the file in wscnt, started with the file's name as its mode (i_xy, a_xz, i_far, ...).
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        Shell(CurDir() & "\wscnt.exe " & System.IO.Path.GetFileNameWithoutExtension(Fname()) & " 0 0 " & CStr(kuse), AppWinStyle.NormalFocus)
+    End Sub
+
+    ' The file name in TextBox3, whichever separator the path has.
+    Private Function Fname() As String
+        Return TextBox3.Text.Substring(TextBox3.Text.LastIndexOfAny("\/".ToCharArray) + 1)
+    End Function
+End Class
