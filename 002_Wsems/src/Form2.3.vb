@@ -107,7 +107,8 @@ Partial Public Class Form2
             ListBox_G5.SelectedIndex = setarray(4).Substring(1, 1)
             TextBox_G6.Text = setarray(5)
             ListBox_G7.SelectedIndex = setarray(6)
-            ListBox_G9.SelectedIndex = setarray(7)
+            NumericUpDown_G8.Text = setarray(7)
+            ListBox_G9.SelectedIndex = setarray(8)
 
             strtmp = sr2.ReadLine
             strtmp = sr2.ReadLine

@@ -502,7 +502,8 @@ Partial Public Class Form3
             TextBox_G2.Text = str(2).Trim
             TextBox_G3.Text = str(3).Trim
             ListBox_G4.SelectedIndex = str(4).Trim
-            ListBox_G6.SelectedIndex = str(5).Trim
+            NumericUpDown_G5.Text = str(5).Trim
+            ListBox_G6.SelectedIndex = str(6).Trim
             str1 = sr.ReadLine()
             str1 = sr.ReadLine()
             res = Split(str1, " ")
