@@ -350,12 +350,12 @@ Partial Public Class Form2
         Dim ss2 As String
         For i As Integer = 0 To Form1.HScrolledListBox_B.Items.Count - 1
             ls1 = Form1.HScrolledListBox_B.Items(i)
+            If ls1.Substring(0, 1) = "c" Then Continue For
             Dim sxh As String
             ' Numbers above 9999 keep only their last four digits, so row 12345 is written as
             ' 2345.
             sxh = Strings.Right((i + 1).ToString("###0"), 4)
-            ' Every row must be at least 8 characters long, or Substring(5, 3) and Substring(8,
-            ' ...) throw.
+            ' "c" rows are skipped above; every other row is at least 8 characters long.
             ss1 = ls1.Substring(4, 1)
             ss2 = ls1.Substring(5, 3).Trim()
             ' Only the row whose 1-based number equals the chosen value gets state 1. Rows in

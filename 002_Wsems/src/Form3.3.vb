@@ -320,7 +320,7 @@ Partial Public Class Form3
     ''' <summary>
     ''' Rewrites every entry of the main window's list. Each entry is laid out as a 4-character
     ''' number, one kept character at index 4, a 3-character flag at 5-7 and the rest from index 8
-    ''' on. Every entry must be at least 8 characters long, or Substring throws.
+    ''' on. "c" entries are left as they are.
     ''' </summary>
     Private Sub NumericUpDown_B1_ValueChanged(sender As Object, e As EventArgs) Handles NumericUpDown_B1.ValueChanged
         Dim msg As String, n As Integer, chstr As String, msgstr As String, newstr As String
@@ -333,6 +333,7 @@ Partial Public Class Form3
 
         For n = 0 To Form1.HScrolledListBox_B.Items.Count - 1
             msgstr = CStr(Form1.HScrolledListBox_B.Items(n))
+            If msgstr.Substring(0, 1) = "c" Then Continue For
             ' With n = 6 the number is "7", padded to "   7". With n = 12344, Right keeps only the
             ' last four digits, "2345".
             Dim nostr As String = Strings.Right((n + 1).ToString("###0"), 4)
