@@ -117,8 +117,8 @@ Partial Public Class Form6
             Dim sr1 As StringReader = New StringReader(TextBox_sb.Text)
             Do While sr1.Peek > -1
                 clm1 = sr1.ReadLine.Trim
-                ' Only one pass collapses double spaces. Split pieces can still be empty, and j
-                ' counts them.
+                ' Only one pass collapses double spaces. Split pieces can still be empty; j counts
+                ' only the others.
                 clm1 = clm1.Replace(vbTab, " ")
                 clm1 = clm1.Replace("  ", " ")
                 STR5_s = ""
@@ -126,9 +126,9 @@ Partial Public Class Form6
                 Dim searchList1 As String() = clm1.Split(" "c)
                 j = 0
                 For Each STR3 As String In searchList1
-                    j = j + 1
                     STR3 = STR3.Trim
                     If STR3 <> "" Then
+                        j = j + 1
                         STR5_s = STR5_s + STR3.PadLeft(10)
                     End If
                 Next STR3
@@ -649,13 +649,14 @@ Partial Public Class Form6
         Dim i1_sb, i2_sb As Integer
         For j_sb = 0 To kMAX
             Dim clm1_sb As String = CStr(Form1.HScrolledListBox_L.Items(j_sb))
-            ' These checks read rows where character 4 is blank, characters 13 to 16 are "1", and
-            ' characters 17 to 20 hold a block number. Shorter rows throw. The i_sb test stops
-            ' both loops at the first missing number, so only one message is shown.
-            If i_sb = 0 And clm1_sb.Substring(3, 1) = " " And clm1_sb.Substring(12, 4).Trim = "1" Then
+            ' These checks read rows where character 5 (check code) is blank, kd in characters 15 to
+            ' 17 is "1", and kt in characters 18 to 22 holds a block number. Shorter rows throw.
+            ' The i_sb test stops both loops at the first missing number, so only one message is
+            ' shown.
+            If i_sb = 0 And clm1_sb.Substring(4, 1) = " " And clm1_sb.Substring(14, 3).Trim = "1" Then
                 found = False
                 For i1_sb = 0 To Form1.ListBox_L2.Items.Count - 1
-                    If CInt(Form1.ListBox_L2.Items(i1_sb)) = CInt(clm1_sb.Substring(16, 4)) Then
+                    If CInt(Form1.ListBox_L2.Items(i1_sb)) = CInt(clm1_sb.Substring(17, 5)) Then
                         found = True
                         Exit For
                     End If
@@ -670,10 +671,10 @@ Partial Public Class Form6
         kMAX = Form1.HScrolledListBox_F.Items.Count - 1
         For j_sb = 0 To kMAX
             Dim clm1_sb As String = CStr(Form1.HScrolledListBox_F.Items(j_sb))
-            If i_sb = 0 And clm1_sb.Substring(3, 1) = " " And clm1_sb.Substring(12, 4).Trim = "1" Then
+            If i_sb = 0 And clm1_sb.Substring(4, 1) = " " And clm1_sb.Substring(14, 3).Trim = "1" Then
                 found = False
                 For i2_sb = 0 To Form1.ListBox_F2.Items.Count - 1
-                    If CInt(Form1.ListBox_F2.Items(i2_sb)) = CInt(clm1_sb.Substring(16, 4)) Then
+                    If CInt(Form1.ListBox_F2.Items(i2_sb)) = CInt(clm1_sb.Substring(17, 5)) Then
                         found = True
                         Exit For
                     End If
@@ -929,7 +930,7 @@ Partial Public Class Form6
         exeProcess = Microsoft.VisualBasic.Shell(CurDir + "\wscnt.exe sub 0 " + clm7 + " " + CStr(kuse), AppWinStyle.NormalFocus)
 
         Dim swRestore = New System.IO.StreamWriter(fn, False, System.Text.Encoding.GetEncoding("shift_jis"))
-        swRestore.WriteLine(clm6)
+        swRestore.Write(clm6)
         swRestore.Close()
 
         Form1.Button_draw.BackColor = System.Drawing.Color.FromArgb(255, 192, 192)
