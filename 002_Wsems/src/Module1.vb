@@ -100,25 +100,23 @@ Module Module1
         lb.Items.AddRange(a)
     End Sub
 
-    ' Row i gets the number i + 1 in columns 0-3 and the check code c in column 4.
-    Private Function Num(s As String, i As Integer, c As String) As String
-        s = s.PadRight(5)
-        Return (i + 1).ToString.PadLeft(4) & c & s.Substring(5)
-    End Function
+    ' Row i of lb gets the number i + 1 in columns 0-3 and the check code c in column 4 (the row is
+    ' only written back when that changes it).
+    Private Sub Num(lb As ListBox, i As Integer, c As String)
+        Dim s As String = CStr(lb.Items(i)).PadRight(5)
+        s = (i + 1).ToString.PadLeft(4) & c & s.Substring(5)
+        If s <> CStr(lb.Items(i)) Then lb.Items(i) = s
+    End Sub
 
-    ' The number in the field at start, 0 when it is blank or past the end of the row.
+    ' The number in the field at start (0-based), 0 when it is blank or past the end of the row.
     Private Function Fld(s As String, start As Integer, length As Integer) As Integer
-        Dim t As String = Mid(s, start + 1, length).Trim
-        If t = "" Then Return 0
-        Return CInt(t)
+        Return CInt(Val(Mid(s, start + 1, length)))
     End Function
 
     Public Sub Check_M()
-        With Form1.HScrolledListBox_M
-            For i As Integer = 0 To .Items.Count - 1
-                .Items(i) = Num(CStr(.Items(i)), i, " ")
-            Next
-        End With
+        For i As Integer = 0 To Form1.HScrolledListBox_M.Items.Count - 1
+            Num(Form1.HScrolledListBox_M, i, " ")
+        Next
     End Sub
 
     ' B rows: 'M' when km is past the last M row, 'F' when a kf is past the last F row. "c" rows
@@ -139,7 +137,7 @@ Module Module1
                         j = j + 5
                     Loop
                 End If
-                .Items(i) = Num(s, i, c)
+                Num(Form1.HScrolledListBox_B, i, c)
             Next
         End With
     End Sub
@@ -156,17 +154,15 @@ Module Module1
                 ElseIf Fld(s, 9, 5) > Form1.HScrolledListBox_L.Items.Count Then
                     c = "R"
                 End If
-                .Items(i) = Num(s, i, c)
+                Num(Form1.HScrolledListBox_F, i, c)
             Next
         End With
     End Sub
 
     Public Sub Check_L()
-        With Form1.HScrolledListBox_L
-            For i As Integer = 0 To .Items.Count - 1
-                .Items(i) = Num(CStr(.Items(i)), i, " ")
-            Next
-        End With
+        For i As Integer = 0 To Form1.HScrolledListBox_L.Items.Count - 1
+            Num(Form1.HScrolledListBox_L, i, " ")
+        Next
     End Sub
 
     ' Checks the structure before a run: kst = 1 (with a message) while a check code stands or a
