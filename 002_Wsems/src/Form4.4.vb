@@ -64,7 +64,7 @@ Partial Public Class Form4
         nvalue = NumericUpDown_G1.Value
     End Sub
 
-    Private Sub Label_G0_Click(sender As Object, e As EventArgs)
+    Private Sub Label_G0_Click(sender As Object, e As EventArgs) Handles Label42.Click
 
     End Sub
 

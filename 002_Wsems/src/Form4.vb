@@ -58,7 +58,7 @@ Partial Public Class Form4
         End If
 
     End Sub
-    Private Sub Panel6_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel6.Paint
+    Private Sub Panel6_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel6.Paint, Panel7.Paint
 
     End Sub
     Private Sub Save_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Save.Click
