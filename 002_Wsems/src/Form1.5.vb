@@ -252,7 +252,7 @@ Partial Public Class Form1
                 Dim enc4 As Encoding = Encoding.GetEncoding("shift_jis")
                 Dim stv4 As New StreamReader(fs4, enc4)
 
-                If ListBox1.SelectedIndex = 0 Then
+                If ListBox1.SelectedIndex <= 0 Then
                     txt = stv4.ReadLine()
                     txt = stv4.ReadLine()
                     txt = stv4.ReadLine()

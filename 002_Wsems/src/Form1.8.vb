@@ -441,8 +441,6 @@ Partial Public Class Form1
                         If i + 1 = CInt(stmd2) Then
                             HScrolledListBox_F.SelectedIndex = ii
                             Exit For
-                        Else
-                            Exit For
                         End If
                     End If
 
