@@ -209,8 +209,7 @@ Module Module1
 
     ' Fits the help text box to its text; at most hmax high, with a scroll bar beyond.
     Private Sub Fit(tb As TextBox, hmax As Integer)
-        Dim h As Integer = TextRenderer.MeasureText(tb.Text, tb.Font, New Size(tb.ClientSize.Width - 6, 0),
-          TextFormatFlags.WordBreak Or TextFormatFlags.TextBoxControl).Height + 8
+        Dim h As Integer = (tb.GetLineFromCharIndex(Math.Max(tb.TextLength - 1, 0)) + 1) * tb.Font.Height + 8
         If h > hmax Then
             tb.Height = hmax : tb.ScrollBars = ScrollBars.Vertical
         Else
