@@ -164,7 +164,6 @@ Partial Class Form8
         NumericUpDown1.Name = "NumericUpDown1"
         NumericUpDown1.Size = New System.Drawing.Size(80, 19)
         NumericUpDown1.TabIndex = 9
-        NumericUpDown1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         NumericUpDown1.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         ' Convert
