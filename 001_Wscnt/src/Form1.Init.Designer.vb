@@ -287,9 +287,9 @@ Partial Public Class Form1
         Me.Panel2.Controls.Add(Me.TextBox_d)
         Me.Panel2.Controls.Add(Me.Label23)
         Me.Panel2.Controls.Add(Me.Button2)
+        Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel2.Location = New System.Drawing.Point(196, 2)
         Me.Panel2.Size = New System.Drawing.Size(200, 92)
-        Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         '
         'RadioButton_a
         '
@@ -409,10 +409,10 @@ Partial Public Class Form1
         '
         'RadioButton_E
         '
+        Me.RadioButton_E.Checked = True
         Me.RadioButton_E.Location = New System.Drawing.Point(100, 3)
         Me.RadioButton_E.Size = New System.Drawing.Size(90, 17)
         Me.RadioButton_E.Text = "English"
-        Me.RadioButton_E.Checked = True
         '
         'Panel10
         '
@@ -439,23 +439,23 @@ Partial Public Class Form1
         Me.Panel10.Controls.Add(Me.Label7)
         Me.Panel10.Controls.Add(Me.NumericUpDown4)
         Me.Panel10.Controls.Add(Me.Label8)
+        Me.Panel10.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel10.Location = New System.Drawing.Point(196, 171)
         Me.Panel10.Size = New System.Drawing.Size(200, 113)
-        Me.Panel10.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         '
         'ComboBoxF
         '
+        Me.ComboBoxF.Items.AddRange(New Object() {"Times New Roman", "Arial", "Courier New", "ＭＳ 明朝", "ＭＳ ゴシック"})
         Me.ComboBoxF.Location = New System.Drawing.Point(2, 2)
         Me.ComboBoxF.Size = New System.Drawing.Size(112, 21)
         Me.ComboBoxF.Text = "Times New Roman"
-        Me.ComboBoxF.Items.AddRange(New Object() {"Times New Roman", "Arial", "Courier New", "ＭＳ 明朝", "ＭＳ ゴシック"})
         '
         'ComboBoxS
         '
+        Me.ComboBoxS.Items.AddRange(New Object() {"Regular", "Bold", "Italic"})
         Me.ComboBoxS.Location = New System.Drawing.Point(116, 2)
         Me.ComboBoxS.Size = New System.Drawing.Size(80, 21)
         Me.ComboBoxS.Text = "Regular"
-        Me.ComboBoxS.Items.AddRange(New Object() {"Regular", "Bold", "Italic"})
         '
         'Label12
         '
@@ -466,9 +466,9 @@ Partial Public Class Form1
         'NumericUpDown_L
         '
         Me.NumericUpDown_L.Location = New System.Drawing.Point(22, 26)
-        Me.NumericUpDown_L.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown_L.Maximum = New Decimal(New Integer() {72, 0, 0, 0})
         Me.NumericUpDown_L.Minimum = New Decimal(New Integer() {4, 0, 0, 0})
+        Me.NumericUpDown_L.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown_L.Value = New Decimal(New Integer() {12, 0, 0, 0})
         '
         'Label13
@@ -480,9 +480,9 @@ Partial Public Class Form1
         'NumericUpDown_N
         '
         Me.NumericUpDown_N.Location = New System.Drawing.Point(92, 26)
-        Me.NumericUpDown_N.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown_N.Maximum = New Decimal(New Integer() {72, 0, 0, 0})
         Me.NumericUpDown_N.Minimum = New Decimal(New Integer() {4, 0, 0, 0})
+        Me.NumericUpDown_N.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown_N.Value = New Decimal(New Integer() {10, 0, 0, 0})
         '
         'Label4
@@ -494,9 +494,9 @@ Partial Public Class Form1
         'NumericUpDown_N2
         '
         Me.NumericUpDown_N2.Location = New System.Drawing.Point(158, 26)
-        Me.NumericUpDown_N2.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown_N2.Maximum = New Decimal(New Integer() {72, 0, 0, 0})
         Me.NumericUpDown_N2.Minimum = New Decimal(New Integer() {4, 0, 0, 0})
+        Me.NumericUpDown_N2.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown_N2.Value = New Decimal(New Integer() {9, 0, 0, 0})
         '
         'Label14
@@ -519,11 +519,11 @@ Partial Public Class Form1
         '
         'NumericUpDown1
         '
-        Me.NumericUpDown1.Location = New System.Drawing.Point(110, 50)
-        Me.NumericUpDown1.Size = New System.Drawing.Size(44, 20)
         Me.NumericUpDown1.Increment = New Decimal(New Integer() {10, 0, 0, 0})
+        Me.NumericUpDown1.Location = New System.Drawing.Point(110, 50)
         Me.NumericUpDown1.Maximum = New Decimal(New Integer() {1000, 0, 0, 0})
         Me.NumericUpDown1.Minimum = New Decimal(New Integer() {10, 0, 0, 0})
+        Me.NumericUpDown1.Size = New System.Drawing.Size(44, 20)
         Me.NumericUpDown1.Value = New Decimal(New Integer() {100, 0, 0, 0})
         '
         'CheckBox4
@@ -559,8 +559,8 @@ Partial Public Class Form1
         'TextBox_1
         '
         Me.TextBox_1.Location = New System.Drawing.Point(146, 74)
-        Me.TextBox_1.Size = New System.Drawing.Size(50, 20)
         Me.TextBox_1.ReadOnly = True
+        Me.TextBox_1.Size = New System.Drawing.Size(50, 20)
         '
         'Label37
         '
@@ -571,9 +571,9 @@ Partial Public Class Form1
         'NumericUpDown5
         '
         Me.NumericUpDown5.Location = New System.Drawing.Point(50, 92)
-        Me.NumericUpDown5.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown5.Maximum = New Decimal(New Integer() {100, 0, 0, 0})
         Me.NumericUpDown5.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.NumericUpDown5.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown5.Value = New Decimal(New Integer() {2, 0, 0, 0})
         '
         'Label7
@@ -585,9 +585,9 @@ Partial Public Class Form1
         'NumericUpDown4
         '
         Me.NumericUpDown4.Location = New System.Drawing.Point(126, 92)
-        Me.NumericUpDown4.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown4.Maximum = New Decimal(New Integer() {10, 0, 0, 0})
         Me.NumericUpDown4.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.NumericUpDown4.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown4.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'Label8
@@ -679,16 +679,16 @@ Partial Public Class Form1
         Me.Panel6.Controls.Add(Me.TextBox_sya)
         Me.Panel6.Controls.Add(Me.NumericUpDown_ya)
         Me.Panel6.Controls.Add(Me.ComboBox2a)
+        Me.Panel6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel6.Location = New System.Drawing.Point(0, 18)
         Me.Panel6.Size = New System.Drawing.Size(396, 88)
-        Me.Panel6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         '
         'Label1a
         '
+        Me.Label1a.BackColor = System.Drawing.Color.White
         Me.Label1a.Location = New System.Drawing.Point(1, 2)
         Me.Label1a.Size = New System.Drawing.Size(18, 18)
         Me.Label1a.Text = "A"
-        Me.Label1a.BackColor = System.Drawing.Color.White
         Me.Label1a.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'TextBox1a
@@ -779,9 +779,9 @@ Partial Public Class Form1
         'NumericUpDown_xa
         '
         Me.NumericUpDown_xa.Location = New System.Drawing.Point(258, 46)
-        Me.NumericUpDown_xa.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown_xa.Maximum = New Decimal(New Integer() {3, 0, 0, 0})
         Me.NumericUpDown_xa.Minimum = New Decimal(New Integer() {3, 0, 0, -2147483648})
+        Me.NumericUpDown_xa.Size = New System.Drawing.Size(38, 20)
         '
         'Label28
         '
@@ -815,16 +815,16 @@ Partial Public Class Form1
         'NumericUpDown_ya
         '
         Me.NumericUpDown_ya.Location = New System.Drawing.Point(258, 67)
-        Me.NumericUpDown_ya.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown_ya.Maximum = New Decimal(New Integer() {3, 0, 0, 0})
         Me.NumericUpDown_ya.Minimum = New Decimal(New Integer() {3, 0, 0, -2147483648})
+        Me.NumericUpDown_ya.Size = New System.Drawing.Size(38, 20)
         '
         'ComboBox2a
         '
+        Me.ComboBox2a.Items.AddRange(New Object() {"Rect", "Circl"})
         Me.ComboBox2a.Location = New System.Drawing.Point(300, 66)
         Me.ComboBox2a.Size = New System.Drawing.Size(56, 21)
         Me.ComboBox2a.Text = "Rect"
-        Me.ComboBox2a.Items.AddRange(New Object() {"Rect", "Circl"})
         '
         'Panel7
         '
@@ -852,16 +852,16 @@ Partial Public Class Form1
         Me.Panel7.Controls.Add(Me.TextBox_syb)
         Me.Panel7.Controls.Add(Me.NumericUpDown_yb)
         Me.Panel7.Controls.Add(Me.ComboBox2b)
+        Me.Panel7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel7.Location = New System.Drawing.Point(0, 106)
         Me.Panel7.Size = New System.Drawing.Size(396, 88)
-        Me.Panel7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         '
         'Label1b
         '
+        Me.Label1b.BackColor = System.Drawing.Color.White
         Me.Label1b.Location = New System.Drawing.Point(1, 2)
         Me.Label1b.Size = New System.Drawing.Size(18, 18)
         Me.Label1b.Text = "B"
-        Me.Label1b.BackColor = System.Drawing.Color.White
         Me.Label1b.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'TextBox1b
@@ -952,9 +952,9 @@ Partial Public Class Form1
         'NumericUpDown_xb
         '
         Me.NumericUpDown_xb.Location = New System.Drawing.Point(258, 46)
-        Me.NumericUpDown_xb.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown_xb.Maximum = New Decimal(New Integer() {3, 0, 0, 0})
         Me.NumericUpDown_xb.Minimum = New Decimal(New Integer() {3, 0, 0, -2147483648})
+        Me.NumericUpDown_xb.Size = New System.Drawing.Size(38, 20)
         '
         'Label30
         '
@@ -988,16 +988,16 @@ Partial Public Class Form1
         'NumericUpDown_yb
         '
         Me.NumericUpDown_yb.Location = New System.Drawing.Point(258, 67)
-        Me.NumericUpDown_yb.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown_yb.Maximum = New Decimal(New Integer() {3, 0, 0, 0})
         Me.NumericUpDown_yb.Minimum = New Decimal(New Integer() {3, 0, 0, -2147483648})
+        Me.NumericUpDown_yb.Size = New System.Drawing.Size(38, 20)
         '
         'ComboBox2b
         '
+        Me.ComboBox2b.Items.AddRange(New Object() {"Rect", "Circl"})
         Me.ComboBox2b.Location = New System.Drawing.Point(300, 66)
         Me.ComboBox2b.Size = New System.Drawing.Size(56, 21)
         Me.ComboBox2b.Text = "Rect"
-        Me.ComboBox2b.Items.AddRange(New Object() {"Rect", "Circl"})
         '
         'Panel8
         '
@@ -1025,16 +1025,16 @@ Partial Public Class Form1
         Me.Panel8.Controls.Add(Me.TextBox_syc)
         Me.Panel8.Controls.Add(Me.NumericUpDown_yc)
         Me.Panel8.Controls.Add(Me.ComboBox2c)
+        Me.Panel8.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel8.Location = New System.Drawing.Point(0, 194)
         Me.Panel8.Size = New System.Drawing.Size(396, 88)
-        Me.Panel8.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         '
         'Label1c
         '
+        Me.Label1c.BackColor = System.Drawing.Color.White
         Me.Label1c.Location = New System.Drawing.Point(1, 2)
         Me.Label1c.Size = New System.Drawing.Size(18, 18)
         Me.Label1c.Text = "C"
-        Me.Label1c.BackColor = System.Drawing.Color.White
         Me.Label1c.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'TextBox1c
@@ -1125,9 +1125,9 @@ Partial Public Class Form1
         'NumericUpDown_xc
         '
         Me.NumericUpDown_xc.Location = New System.Drawing.Point(258, 46)
-        Me.NumericUpDown_xc.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown_xc.Maximum = New Decimal(New Integer() {3, 0, 0, 0})
         Me.NumericUpDown_xc.Minimum = New Decimal(New Integer() {3, 0, 0, -2147483648})
+        Me.NumericUpDown_xc.Size = New System.Drawing.Size(38, 20)
         '
         'Label32
         '
@@ -1161,16 +1161,16 @@ Partial Public Class Form1
         'NumericUpDown_yc
         '
         Me.NumericUpDown_yc.Location = New System.Drawing.Point(258, 67)
-        Me.NumericUpDown_yc.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown_yc.Maximum = New Decimal(New Integer() {3, 0, 0, 0})
         Me.NumericUpDown_yc.Minimum = New Decimal(New Integer() {3, 0, 0, -2147483648})
+        Me.NumericUpDown_yc.Size = New System.Drawing.Size(38, 20)
         '
         'ComboBox2c
         '
+        Me.ComboBox2c.Items.AddRange(New Object() {"Rect", "Circl"})
         Me.ComboBox2c.Location = New System.Drawing.Point(300, 66)
         Me.ComboBox2c.Size = New System.Drawing.Size(56, 21)
         Me.ComboBox2c.Text = "Rect"
-        Me.ComboBox2c.Items.AddRange(New Object() {"Rect", "Circl"})
         '
         'Panel3
         '
@@ -1261,9 +1261,9 @@ Partial Public Class Form1
         'NumericUpDown3
         '
         Me.NumericUpDown3.Location = New System.Drawing.Point(226, 1)
-        Me.NumericUpDown3.Size = New System.Drawing.Size(44, 20)
         Me.NumericUpDown3.Maximum = New Decimal(New Integer() {1000, 0, 0, 0})
         Me.NumericUpDown3.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.NumericUpDown3.Size = New System.Drawing.Size(44, 20)
         Me.NumericUpDown3.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'CheckBox1
@@ -1281,9 +1281,9 @@ Partial Public Class Form1
         'CheckBox2
         '
         Me.CheckBox2.AutoSize = True
+        Me.CheckBox2.Checked = True
         Me.CheckBox2.Location = New System.Drawing.Point(2, 26)
         Me.CheckBox2.Text = "Colour"
-        Me.CheckBox2.Checked = True
         '
         'CheckBox1e
         '
@@ -1306,9 +1306,9 @@ Partial Public Class Form1
         'NumericUpDown9
         '
         Me.NumericUpDown9.Location = New System.Drawing.Point(250, 24)
-        Me.NumericUpDown9.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown9.Maximum = New Decimal(New Integer() {10, 0, 0, 0})
         Me.NumericUpDown9.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.NumericUpDown9.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown9.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'CheckBox1c
@@ -1332,9 +1332,9 @@ Partial Public Class Form1
         'NumericUpDown2
         '
         Me.NumericUpDown2.Location = New System.Drawing.Point(74, 46)
-        Me.NumericUpDown2.Size = New System.Drawing.Size(40, 20)
         Me.NumericUpDown2.Maximum = New Decimal(New Integer() {100, 0, 0, 0})
         Me.NumericUpDown2.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.NumericUpDown2.Size = New System.Drawing.Size(40, 20)
         Me.NumericUpDown2.Value = New Decimal(New Integer() {7, 0, 0, 0})
         '
         'Label33
@@ -1346,9 +1346,9 @@ Partial Public Class Form1
         'NumericUpDown6
         '
         Me.NumericUpDown6.Location = New System.Drawing.Point(156, 46)
-        Me.NumericUpDown6.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown6.Maximum = New Decimal(New Integer() {10, 0, 0, 0})
         Me.NumericUpDown6.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.NumericUpDown6.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown6.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'Label34
@@ -1399,16 +1399,16 @@ Partial Public Class Form1
         Me.Panel5.Controls.Add(Me.PictureBox7a)
         Me.Panel5.Controls.Add(Me.PictureBox7b)
         Me.Panel5.Controls.Add(Me.Label35)
+        Me.Panel5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel5.Location = New System.Drawing.Point(0, 68)
         Me.Panel5.Size = New System.Drawing.Size(396, 44)
-        Me.Panel5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         '
         'RadioButton6
         '
+        Me.RadioButton6.Checked = True
         Me.RadioButton6.Location = New System.Drawing.Point(2, 2)
         Me.RadioButton6.Size = New System.Drawing.Size(80, 17)
         Me.RadioButton6.Text = "Cyan-Red"
-        Me.RadioButton6.Checked = True
         '
         'PictureBox6a
         '
@@ -1552,9 +1552,9 @@ Partial Public Class Form1
         '
         'HScrollBar1a
         '
+        Me.HScrollBar1a.LargeChange = 1
         Me.HScrollBar1a.Location = New System.Drawing.Point(78, 2)
         Me.HScrollBar1a.Size = New System.Drawing.Size(100, 17)
-        Me.HScrollBar1a.LargeChange = 1
         Me.HScrollBar1a.Value = 100
         '
         'TextBox2_a
@@ -1587,9 +1587,9 @@ Partial Public Class Form1
         '
         'HScrollBar1b
         '
+        Me.HScrollBar1b.LargeChange = 1
         Me.HScrollBar1b.Location = New System.Drawing.Point(78, 24)
         Me.HScrollBar1b.Size = New System.Drawing.Size(100, 17)
-        Me.HScrollBar1b.LargeChange = 1
         '
         'TextBox2_b
         '
@@ -1621,9 +1621,9 @@ Partial Public Class Form1
         '
         'HScrollBar1
         '
+        Me.HScrollBar1.LargeChange = 1
         Me.HScrollBar1.Location = New System.Drawing.Point(78, 162)
         Me.HScrollBar1.Size = New System.Drawing.Size(100, 17)
-        Me.HScrollBar1.LargeChange = 1
         Me.HScrollBar1.Value = 50
         '
         'BirdEye
@@ -1635,9 +1635,9 @@ Partial Public Class Form1
         'NumericUpDown7
         '
         Me.NumericUpDown7.Location = New System.Drawing.Point(266, 160)
-        Me.NumericUpDown7.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown7.Maximum = New Decimal(New Integer() {100, 0, 0, 0})
         Me.NumericUpDown7.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.NumericUpDown7.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown7.Value = New Decimal(New Integer() {20, 0, 0, 0})
         '
         'Label9
@@ -1649,9 +1649,9 @@ Partial Public Class Form1
         'NumericUpDown8
         '
         Me.NumericUpDown8.Location = New System.Drawing.Point(318, 160)
-        Me.NumericUpDown8.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown8.Maximum = New Decimal(New Integer() {90, 0, 0, 0})
         Me.NumericUpDown8.Minimum = New Decimal(New Integer() {0, 0, 0, 0})
+        Me.NumericUpDown8.Size = New System.Drawing.Size(38, 20)
         Me.NumericUpDown8.Value = New Decimal(New Integer() {30, 0, 0, 0})
         '
         'Label10
@@ -1668,10 +1668,10 @@ Partial Public Class Form1
         '
         'ComboBox1
         '
+        Me.ComboBox1.Items.AddRange(New Object() {"Black", "Red", "Green", "Yellow", "Blue", "White"})
         Me.ComboBox1.Location = New System.Drawing.Point(74, 182)
         Me.ComboBox1.Size = New System.Drawing.Size(62, 21)
         Me.ComboBox1.Text = "White"
-        Me.ComboBox1.Items.AddRange(New Object() {"Black", "Red", "Green", "Yellow", "Blue", "White"})
         '
         'Button11
         '
@@ -1734,9 +1734,9 @@ Partial Public Class Form1
         Me.Panel_P.Controls.Add(Me.PictureBoxB)
         Me.Panel_P.Controls.Add(Me.PictureBoxC)
         Me.Panel_P.Controls.Add(Me.TextBox3)
+        Me.Panel_P.AutoScroll = True
         Me.Panel_P.Location = New System.Drawing.Point(400, 0)
         Me.Panel_P.Size = New System.Drawing.Size(780, 780)
-        Me.Panel_P.AutoScroll = True
         '
         'Button3
         '
@@ -1762,9 +1762,9 @@ Partial Public Class Form1
         'TextBox3
         '
         Me.TextBox3.Location = New System.Drawing.Point(0, 0)
-        Me.TextBox3.Size = New System.Drawing.Size(765, 765)
         Me.TextBox3.Multiline = True
         Me.TextBox3.ScrollBars = System.Windows.Forms.ScrollBars.Both
+        Me.TextBox3.Size = New System.Drawing.Size(765, 765)
         Me.TextBox3.WordWrap = False
         '
         'ListBox1
