@@ -7,7 +7,7 @@ Imports Wscnt
 Public Class WindowJobsTests
     Implements IDisposable
 
-    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "wscnttest")
+    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "wscnttest" & Process.GetCurrentProcess().Id)
     Private ReadOnly data As String = Path.Combine(dir, "i_xy.out")
     Private ReadOnly exePth As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "wscnt.pth")
     Private ReadOnly cwd As String = Directory.GetCurrentDirectory()
