@@ -4,9 +4,9 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Strings and tooltips are loaded only in the Else branch, which runs when this button becomes
-    ''' unchecked. Checking it only clears the other button and leaves the current strings and
-    ''' tooltips as they are.
+    ''' The Japanese strings are loaded in the Else branch, which runs when this button becomes
+    ''' unchecked; checking it clears J, whose handler loads the English ones. The tooltips are set
+    ''' from the current strings in both cases.
     ''' </summary>
     Private Sub RadioButton_E_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton_E.CheckedChanged
         If RadioButton_E.Checked Then
@@ -119,6 +119,7 @@ Partial Public Class Form1
             msg_78 = "縦軸目盛り線単位。"
             msg_79 = "縦軸目盛り線の変位幅。"
             msg_80 = "縦軸目盛りの少数点以下の桁数。"
+        End If
 
             ' SetToolTip keeps the string it is given, so assigning a new value to a msg_ variable
             ' later does not change a tooltip until this block runs again.
@@ -276,7 +277,6 @@ Partial Public Class Form1
             ToolTip1.SetToolTip(NumericUpDown_ya, msg_80)
             ToolTip1.SetToolTip(NumericUpDown_yb, msg_80)
             ToolTip1.SetToolTip(NumericUpDown_yc, msg_80)
-        End If
     End Sub
 
     Private Sub RadioButton_d_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton_d.CheckedChanged

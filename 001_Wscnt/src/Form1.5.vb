@@ -11,7 +11,7 @@ Partial Public Class Form1
             .Title = "ファイルの選択"
             .CheckFileExists = True
             .RestoreDirectory = True
-            .Filter = "wscnt*.pth"
+            .Filter = "wscnt*.pth|wscnt*.pth"
 
             .FileName = ""
 
