@@ -263,6 +263,7 @@ Public Class WindowJobsTests
         Assert.Equal("指定ファイルを描画します。", f.ToolTip1.GetToolTip(f.Button_draw))
         f.RadioButton_E.Checked = True
         Assert.Equal("Draws the specified file.", f.msg_1)
+        Assert.Equal("Draws the specified file.", f.ToolTip1.GetToolTip(f.Button_draw))
         Assert.False(f.RadioButton_J.Checked)
     End Sub
 
