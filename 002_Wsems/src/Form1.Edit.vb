@@ -48,7 +48,7 @@ Partial Public Class Form1
     ''' </summary>
     Function Row_B(k As Integer) As String
         Dim s As String = k.ToString.PadLeft(4) + " " + Math.Max(ListBox_B1.SelectedIndex, 0).ToString.PadLeft(3) +
-            CInt(NumericUpDown_B.Value).ToString.PadLeft(4) + CInt(NumericUpDown_Bp.Value).ToString.PadLeft(4) + Fmt(TextBox_B1, 9)
+            CInt(NumericUpDown_B.Text).ToString.PadLeft(4) + CInt(NumericUpDown_Bp.Text).ToString.PadLeft(4) + Fmt(TextBox_B1, 9)
         For Each t As String In TextBox_B.Lines
             If t.Trim <> "" Then s += CInt(t).ToString.PadLeft(5)
         Next
@@ -78,7 +78,7 @@ Partial Public Class Form1
     Function Row_F(k As Integer) As String
         Dim s As String = Row_kd(ListBox_F1, ListBox_F4, ListBox_F2, CheckBox_F)
         If s = "" Then Return ""
-        s = k.ToString.PadLeft(4) + CInt(NumericUpDown_F.Value).ToString.PadLeft(5) + CInt(TextBox_F.Text).ToString.PadLeft(5) + s +
+        s = k.ToString.PadLeft(4) + CInt(NumericUpDown_F.Text).ToString.PadLeft(5) + CInt(TextBox_F.Text).ToString.PadLeft(5) + s +
             CSng(TextBox_F1.Text).ToString("###0.0##").PadLeft(8)
         For Each t As TextBox In {TextBox_F2, TextBox_F3, TextBox_F4, TextBox_F5, TextBox_F6, TextBox_F7, TextBox_F8, TextBox_F9}
             s += Fmt(t, 10)

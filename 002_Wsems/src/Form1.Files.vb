@@ -84,6 +84,7 @@ Partial Public Class Form1
     ''' </summary>
     Sub Str_write(fn As String)
         Dim sw As New StreamWriter(fn, False, Encoding.GetEncoding("shift_jis"))
+        sw.NewLine = vbCrLf
         sw.WriteLine("*      wdx(um)   wdy(um)   dxy(um)    dz(um)")
         sw.WriteLine(Fmt(TextBox_A1, 10) + Fmt(TextBox_A2, 10) + Fmt(TextBox_A3, 10) + Fmt(TextBox_A4, 10))
         sw.WriteLine("*      stx(um)   sty(um)   csx(um)   csy(um)")
