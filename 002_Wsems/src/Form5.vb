@@ -17,11 +17,13 @@ Public Class Form5
         Dim s1 As String
         Dim name_list(200), line_list(200) As String
         With ListBox_nk
-            ' Each removal shifts the later indexes, so the first selected item is taken again
-            ' until none is left.
-            Do While .SelectedIndex > -1
-                .Items.RemoveAt(.SelectedIndex)
-            Loop
+            ' The selection is taken and cleared first, then the items go from the last one up, so
+            ' the indexes still hold (Mono's list does not shift its selection on a removal).
+            Dim sel() As Integer = .SelectedIndices.Cast(Of Integer)().ToArray()
+            .ClearSelected()
+            For i = sel.Length - 1 To 0 Step -1
+                .Items.RemoveAt(sel(i))
+            Next
         End With
 
         ' Removing lines changes block sizes, so the counts are rebuilt and written back into each

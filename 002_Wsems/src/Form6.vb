@@ -21,13 +21,16 @@ Partial Public Class Form6
         Dim clm7(2000) As String
         Dim i, n, k As Integer
 
-        ' Removing a row shifts the indices, so SelectedIndex is read again until nothing is left
-        ' selected. If a header is removed but its following rows stay, the rebuild counts those
-        ' rows with the block above.
+        ' The selection is taken and cleared first, then the rows go from the last one up, so the
+        ' indexes still hold (Mono's list does not shift its selection on a removal). If a header
+        ' is removed but its following rows stay, the rebuild counts those rows with the block
+        ' above.
         With ListBox_sb
-            Do While .SelectedIndex > -1
-                .Items.RemoveAt(.SelectedIndex)
-            Loop
+            Dim sel() As Integer = .SelectedIndices.Cast(Of Integer)().ToArray()
+            .ClearSelected()
+            For i = sel.Length - 1 To 0 Step -1
+                .Items.RemoveAt(sel(i))
+            Next
         End With
 
         n = 0
