@@ -23,7 +23,7 @@ Public Class SolverWindowTests
         f.ListBox1.SelectedIndex = k
         f.TextBox_A1.Text = "10.0" : f.TextBox_A2.Text = "0.0" : f.TextBox_A3.Text = "0.1" : f.TextBox_A4.Text = "0.05"
         Rows(f.HScrolledListBox_M, "   1               0       1.0       0.0       0.0", "   2               0       1.5       0.0       0.0")
-        Rows(f.HScrolledListBox_L, "   1            1    9     0.0      0.00      0.00      2.00      2.00      0.00      0.00       0.0")
+        Rows(f.HScrolledListBox_L, "   1            0    0     0.0      0.00      0.00      2.00      2.00      0.00      0.00       0.0")
         Rows(f.HScrolledListBox_F, "   1    2    1  0    1     0.0      0.00      0.00      4.00      4.00      0.00      0.00       0.0       0.0")
         Rows(f.HScrolledListBox_B, "   1   0   1   0     1.00    0", "c", "   3   1   2   0     0.50    1", "   4   2   1   0     1.00    0")
         f.Button_next.PerformClick()
@@ -207,5 +207,158 @@ Public Class SolverWindowTests
         Assert.True(fm.Form7.Visible)
         fm.Form4.Button_Return.PerformClick()
         Assert.False(fm.Form7.Visible)
+    End Sub
+    ' nk.dat: a name line ("**", the name in 8, its row count in 10), then rows of 10-wide values.
+    Private ReadOnly Si() As String = {"**      Si         1", "       0.4       5.6       0.4"}
+
+    <Fact>
+    Sub Nk_editor_adds_pasted_rows_refuses_bad_names_sorts_copies_removes_and_clears()
+        File.WriteAllLines(Path.Combine(dir, "nk.dat"), Si)
+        f.Show()
+        Raise(f.Button_M2, "Click")
+        Dim e5 As Form5 = fm.Form5
+        e5.TextBox_name.Text = "Au"
+        e5.TextBox_nk.Text = "0.4" & vbTab & "1.5 2.0" & vbCrLf & "0.5  1.6   2.1" & vbCrLf
+        e5.Add_nk.PerformClick()
+        Assert.Equal(Si.Concat({"**      Au         2", "       0.4       1.5       2.0", "       0.5       1.6       2.1"}), Items(e5.ListBox_nk))
+        said.Clear()
+        For Each n In {"", "Au"}
+            e5.TextBox_name.Text = n
+            e5.TextBox_nk.Text = "1 1 1" & vbCrLf
+            Using Answer()
+                e5.Add_nk.PerformClick()
+            End Using
+        Next
+        Assert.Equal({Module1.msg5_c02, Module1.msg5_c03}, said)
+        e5.Button_sort.PerformClick()
+        Assert.Equal({"      Au         2", "      Si         1"}, Items(e5.ListBox1))
+        Assert.Equal(Si, Items(e5.ListBox_nk).Skip(3))
+        ' A click on a name selects its block for Copy and Rm.
+        e5.ListBox1.SelectedIndex = 1
+        Raise(e5.ListBox1, "Click")
+        e5.Button2.PerformClick()
+        Assert.Equal(String.Join(vbCrLf, Si) & vbCrLf, Clipboard.GetText())
+        e5.Rm_nk.PerformClick()
+        Assert.Equal({"      Au         2"}, Items(e5.ListBox1))
+        Assert.Equal(3, e5.ListBox_nk.Items.Count)
+        e5.Button_nk2.PerformClick()
+        Assert.Empty(e5.ListBox_nk.Items)
+        Module1.knk = 0
+        Using Answer()
+            e5.Return_nk.PerformClick()
+        End Using
+    End Sub
+
+    <Fact>
+    Sub Nk_dat_round_trip_through_save_as_and_open_and_Return_writes_it_for_Form1()
+        Dim nk As String = Path.Combine(dir, "nk.dat"), lines() As String = Si.Concat({"**      Au         1", "       0.5       1.6       2.1"}).ToArray()
+        File.WriteAllLines(nk, lines)
+        File.Delete(Path.Combine(dir, "nk_t.dat"))
+        Open(0).Hide()
+        f.Show()
+        Raise(f.Button_M2, "Click")
+        Dim e5 As Form5 = fm.Form5
+        Using Answer("nk_t.dat")
+            e5.Save.PerformClick()
+        End Using
+        e5.Button_nk2.PerformClick()
+        Using Answer("nk_t.dat")
+            e5.Open.PerformClick()
+        End Using
+        Assert.Equal(lines, Items(e5.ListBox_nk))
+        File.Delete(nk)
+        said.Clear()
+        Using Answer()
+            e5.Return_nk.PerformClick()
+        End Using
+        Assert.Equal({Module1.msg5_c01}, said)
+        Assert.Equal(lines, File.ReadAllLines(nk))
+        Assert.Equal({"Si", "Au"}, Items(f.ListBox_M2))
+        Assert.False(e5.Visible)
+    End Sub
+
+    ' sub.dat: a block's first row holds its label in columns 0-4 ("P 007" points, "A   3" from
+    ' afm.exe), the rows after it start with five spaces.
+    Private ReadOnly P7() As String = {"P 007       0.0       0.0       1.0       0.0       1.0       1.0       0.0       1.0"}
+
+    <Fact>
+    Sub Sub_editor_adds_points_and_AFM_blocks_sorts_copies_removes_and_clears()
+        File.WriteAllLines(Path.Combine(dir, "sub.dat"), P7)
+        f.Show()
+        Raise(f.Button_F2, "Click")
+        Dim e6 As Form6 = fm.Form6
+        e6.RadioButton_sb1.Checked = True
+        e6.TextBox_sb1.Text = "9"
+        e6.TextBox_sb.Text = "0   0 2 0" & vbTab & "2 2 0 2" & vbCrLf & "0 0 3 0 3 3 0 3"
+        e6.Add_sb.PerformClick()
+        Assert.Equal(P7.Concat({"P 009" & String.Concat({"0", "0", "2", "0", "2", "2", "0", "2"}.Select(Function(v) v.PadLeft(10))),
+                                "     " & String.Concat({"0", "0", "3", "0", "3", "3", "0", "3"}.Select(Function(v) v.PadLeft(10)))}), Items(e6.ListBox_sb))
+        ' AFM: dx dy, dz, and rows of heights, turned into a block by afm.exe.
+        e6.RadioButton_sb2.Checked = True
+        e6.TextBox_sb1.Text = "3"
+        e6.TextBox_sb2.Text = "0.1 0.1"
+        e6.TextBox_sb3.Text = "0.02"
+        e6.TextBox_sb.Text = "0 1 2" & vbCrLf & "1 2 3"
+        e6.Add_sb.PerformClick()
+        Assert.Equal("A   3       3.0       2.0       0.1       0.1      0.02", e6.ListBox_sb.Items(3))
+        Assert.Equal({"P 007         0", "P 009         1", "A   3         3"}, Items(e6.ListBox1))
+        said.Clear()
+        e6.TextBox_sb1.Text = "9"
+        Using Answer()
+            e6.Add_sb.PerformClick()
+        End Using
+        Assert.Equal({Module1.msg6_c05}, said)
+        e6.Button_sort.PerformClick()
+        Assert.Equal({"A   3         0", "P 007         3", "P 009         4"}, Items(e6.ListBox1))
+        e6.ListBox1.SelectedIndex = 1
+        Raise(e6.ListBox1, "Click")
+        e6.Button2.PerformClick()
+        Assert.Equal(P7(0) & vbCrLf, Clipboard.GetText())
+        e6.Rm_sb.PerformClick()
+        Assert.Equal({"A   3         0", "P 009         3"}, Items(e6.ListBox1))
+        e6.Button_sb2.PerformClick()
+        Assert.Empty(e6.ListBox_sb.Items)
+        Module1.ksb = 0
+        Using Answer()
+            e6.Button_sb.PerformClick()
+        End Using
+    End Sub
+
+    <Fact>
+    Sub Sub_dat_round_trip_Draw_through_ems_and_Wscnt_and_Return_writes_it_for_Form1()
+        Dim sb As String = Path.Combine(dir, "sub.dat"), lines() As String = P7.Concat({"     " & P7(0).Substring(5)}).ToArray()
+        File.WriteAllLines(sb, lines)
+        File.Delete(Path.Combine(dir, "sub_t.dat"))
+        Open(0).Hide()
+        f.Show()
+        Raise(f.Button_F2, "Click")
+        Dim e6 As Form6 = fm.Form6
+        Using Answer("sub_t.dat")
+            e6.Save.PerformClick()
+        End Using
+        e6.Button_sb2.PerformClick()
+        Using Answer("sub_t.dat")
+            e6.Open.PerformClick()
+        End Using
+        Assert.Equal(lines, Items(e6.ListBox_sb))
+        ' Draw: the chosen block alone through ems.exe, then Wscnt; sub.dat is left as it was.
+        e6.ListBox1.SelectedIndex = 0
+        Raise(e6.ListBox1, "Click")
+        e6.Button_draw.PerformClick()
+        Assert.Equal("sub 0 2 " & Module1.kuse, Wscnt())
+        Assert.Equal(lines, File.ReadAllLines(sb))
+        ' Return saves sub.dat, refills Form1's block lists and tells of an F row (kd 1) whose
+        ' block 8 is missing.
+        Rows(f.HScrolledListBox_F, "   1    2    1  1    8     0.0      0.00      0.00      4.00      4.00      0.00      0.00       0.0       0.0")
+        File.Delete(sb)
+        said.Clear()
+        Using Answer()
+            e6.Button_sb.PerformClick()
+        End Using
+        Assert.Equal(lines, File.ReadAllLines(sb))
+        Assert.Equal({"007"}, Items(f.ListBox_F2))
+        Assert.Equal({"007"}, Items(f.ListBox_L2))
+        Assert.Equal({Module1.msg6_c01, Module1.msg1_c10}, said)
+        Assert.False(e6.Visible)
     End Sub
 End Class
