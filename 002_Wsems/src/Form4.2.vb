@@ -157,7 +157,7 @@ Partial Public Class Form4
 
         Dim rch As Single
         ' The y-plane step is a third of the larger of stpy and sumtk, rounded down to 10, 5, 2,
-        ' 1, 0.5, 0.2 or 0.1, with 0.01 as the floor. For example, stpy 30 and sumtk 12 give rch
+        ' 1 ... 0.02, with 0.01 as the floor. For example, stpy 30 and sumtk 12 give rch
         ' 10 and a step of "10", and stpy 4.5 gives 1.5 and a step of "1". r1 is only passed to
         ' the solver for the xz run.
         rch = CType(Math.Max(stpy, sumtk) / 3.0, Single)
@@ -175,7 +175,7 @@ Partial Public Class Form4
             r1 = "0.2"
         ElseIf rch >= 0.1 Then
             r1 = "0.1"
-        ElseIf (rch / 2.0) >= 0.05 Then
+        ElseIf rch >= 0.05 Then
             r1 = "0.05"
         ElseIf rch >= 0.02 Then
             r1 = "0.02"
