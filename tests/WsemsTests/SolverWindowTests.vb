@@ -361,4 +361,21 @@ Public Class SolverWindowTests
         Assert.Equal({Module1.msg6_c01, Module1.msg1_c10}, said)
         Assert.False(e6.Visible)
     End Sub
+    ' The step handed to the solver (and on to Wscnt): the larger of the plane's width and the sum
+    ' of the layers over 3, rounded down to 10, 5, 2, 1 ... 0.01; Form4 halves it for yz.
+    <Fact>
+    Sub Run_step_is_a_third_of_the_larger_width_rounded_down_in_1_2_5_steps()
+        For Each c In {({"0", "30", "0", "wsf_xz 10 2"}), ({"0", "0.18", "0", "wsf_xz 0.05 2"}), ({"1", "10", "4.5", "wsr_yz 1 2"}),
+                       ({"2", "0.18", "0", "wsb_xz 0.05 2"}), ({"2", "10", "30", "wsb_yz 5 2"})}
+            Dim w As Form = Open(CInt(c(0)))
+            Rows(f.HScrolledListBox_B, "   1   0   1   0     0.01    0", "   2   0   2   0     0.01    1", "   3   0   1   0     0.01    0")
+            f.TextBox_A1.Text = c(1)
+            f.TextBox_A2.Text = c(2)
+            CType(w.Controls.Find("RadioButton_yz", True)(0), RadioButton).Enabled = True
+            CType(w.Controls.Find(If(c(2) = "0", "RadioButton_xz", "RadioButton_yz"), True)(0), RadioButton).Checked = True
+            CType(w.Controls.Find("Run", True)(0), Button).PerformClick()
+            Assert.Equal(c(3), Wscnt())
+            CType(w.Controls.Find("Button_Return", True)(0), Button).PerformClick()
+        Next
+    End Sub
 End Class
