@@ -16,6 +16,11 @@ Public Class SolverWindowTests
         New String() {"NumericUpDown_G5=2", "ListBox_G6=2", "TextBox_I1=0.63"},
         New String() {"NumericUpDown_G1=2", "ListBox_G6=1", "ListBox_Ic=1", "TextBox_Ib=0.25", "TextBox_I1=0.63"}}
 
+    ' Programs Wsems starts by a path with "\" find their assemblies (Stubs.dll) through MONO_PATH.
+    Sub New()
+        Environment.SetEnvironmentVariable("MONO_PATH", dir)
+    End Sub
+
     ' Form1 as the program starts it, a structure of two materials and four layers (one "c", one
     ' kl=2), the solver k chosen, then Next.
     Private Function Open(k As Integer) As Form
