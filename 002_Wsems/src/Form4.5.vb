@@ -58,6 +58,12 @@ Partial Public Class Form4
         End Try
     End Sub
 
+    ' Closing by the window frame takes the way of Return, as Form2 and Form3 do.
+    Private Sub Form4_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        Form1.Button_draw.Enabled = True
+        Button_Return.PerformClick()
+    End Sub
+
     Private Sub Serial_Click(sender As Object, e As EventArgs) Handles Serial.Click
         Form7.Hide()
         Form9.Hide()
