@@ -121,6 +121,7 @@ Public Class SolverWindowTests
             CType(w.Controls.Find("Button_Return", True)(0), Button).PerformClick()
         Next
     End Sub
+
     <Fact>
     Sub Save_writes_the_layout_of_Run_and_Transfer_reads_it_back()
         For k = 0 To 2
@@ -169,7 +170,7 @@ Public Class SolverWindowTests
             CType(w.Controls.Find("Button_Return", True)(0), Button).PerformClick()
         Next
         ' Form4's outputs from item 3 on can be drawn.
-        Dim w4 As Form = Open(2)
+        Open(2)
         File.WriteAllText(Path.Combine(dir, "i_xy.out"), "1 1 1.0 1.0 0 0")
         fm.Form4.ListBox2.SelectedIndex = 3
         Raise(fm.Form4.ListBox2, "DoubleClick")
@@ -213,6 +214,7 @@ Public Class SolverWindowTests
         fm.Form4.Button_Return.PerformClick()
         Assert.False(fm.Form7.Visible)
     End Sub
+
     ' nk.dat: a name line ("**", the name in 8, its row count in 10), then rows of 10-wide values.
     Private ReadOnly Si() As String = {"**      Si         1", "       0.4       5.6       0.4"}
 
@@ -259,7 +261,7 @@ Public Class SolverWindowTests
         Dim nk As String = Path.Combine(dir, "nk.dat"), lines() As String = Si.Concat({"**      Au         1", "       0.5       1.6       2.1"}).ToArray()
         File.WriteAllLines(nk, lines)
         File.Delete(Path.Combine(dir, "nk_t.dat"))
-        Open(0).Hide()
+        Open(0).Hide() ' Form1's structure as Open sets it
         f.Show()
         Raise(f.Button_M2, "Click")
         Dim e5 As Form5 = fm.Form5
@@ -334,7 +336,7 @@ Public Class SolverWindowTests
         Dim sb As String = Path.Combine(dir, "sub.dat"), lines() As String = P7.Concat({"     " & P7(0).Substring(5)}).ToArray()
         File.WriteAllLines(sb, lines)
         File.Delete(Path.Combine(dir, "sub_t.dat"))
-        Open(0).Hide()
+        Open(0).Hide() ' Form1's structure as Open sets it
         f.Show()
         Raise(f.Button_F2, "Click")
         Dim e6 As Form6 = fm.Form6
