@@ -5,6 +5,10 @@
 set -uo pipefail
 cd "$(dirname "$0")/.."
 export MONO_IOMAP=all
+# Print goes to the PDF printer; Mono's file dialogs open in the Desktop folder (a message box
+# that no test answers when it is missing).
+bash .ci/printer.sh || exit 1
+mkdir -p "$HOME/Desktop"
 for p in tests/*Tests/*.vbproj; do
   dotnet build "$p" -nologo -v q -clp:ErrorsOnly || exit 1
 done

@@ -169,6 +169,20 @@ Partial Public Class Form1
         ListBox1.SelectedIndex = 0
         TextBox_A1_TextChanged(Me, EventArgs.Empty)
         TextBox_A2_TextChanged(Me, EventArgs.Empty)
+        ' The material names of nk.dat and the block numbers of sub.dat, as Form5/Form6's Return
+        ' hand them on.
+        Nk_read()
+        If Form5.ListBox1.Items.Count > 0 Then ListBox_M2.Items.Clear()
+        For Each s As String In Form5.ListBox1.Items
+            ListBox_M2.Items.Add(Mid(s, 1, 8).Trim())
+        Next
+        Sub_read()
+        For Each s As String In Form6.ListBox_sb.Items
+            If Mid(s, 1, 5) <> "     " Then
+                ListBox_F2.Items.Add(Mid(s, 2, 4).Trim())
+                ListBox_L2.Items.Add(Mid(s, 2, 4).Trim())
+            End If
+        Next
     End Sub
 
 End Class
