@@ -143,6 +143,30 @@ Public Class SolverWindowTests
         Next
     End Sub
 
+    ' Sequence: a series of Lam values made from the run's input loads back through Transfer.
+    <Fact>
+    Sub Sequence_files_load_back_through_Transfer_with_their_values()
+        Dim f8 As Form8 = fm.Form8
+        For k = 0 To 2
+            Dim w As Form = Open(k)
+            CType(w.Controls.Find("Run", True)(0), Button).PerformClick()
+            Wscnt()
+            CType(w.Controls.Find("Serial", True)(0), Button).PerformClick()
+            f8.RadioButton_Lam.Checked = True
+            f8.TextBox1.Text = "0.6" : f8.TextBox2.Text = "0.05" : f8.NumericUpDown1.Value = 2
+            f8.Convert.PerformClick()
+            f8.TextBox3.Text = Path.Combine(dir, "seq")
+            GetType(TextBox).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f8.TextBox3, {New KeyEventArgs(Keys.Enter)})
+            f8.Save.PerformClick()
+            f8.Button_Return.PerformClick()
+            Using Answer(Path.Combine("seq", Names(k) & "_Lam0.65.dat"))
+                CType(w.Controls.Find("Transfer", True)(0), Button).PerformClick()
+            End Using
+            Assert.Equal("0.65", w.Controls.Find("TextBox_I1", True)(0).Text)
+            CType(w.Controls.Find("Button_Return", True)(0), Button).PerformClick()
+        Next
+    End Sub
+
     ' kl choice: the chosen row (numbers count the "c" row) gets kl 1; Form2 keeps kl 2 and 3.
     <Fact>
     Sub Kl_choice_marks_the_chosen_layer_and_leaves_c_rows()
