@@ -22,7 +22,8 @@ for d in tests/*Tests; do
   t=$(basename "$d"); b="$d/bin/Debug/net48"
   # The runner gets a name of its own: a Wscnt started with a mode ends other processes of its name.
   cp "$runner"/* "$b/"; cp "$b/xunit.console.exe" "$b/run-$t.exe"; cp "$b/xunit.console.exe.config" "$b/run-$t.exe.config"
-  out=$(cd "$b" && timeout 1800 mono "run-$t.exe" "$t.dll" -parallel none -noshadow 2>&1 | tee /dev/stderr)
+  out=$(cd "$b" && timeout 1800 mono "run-$t.exe" "$t.dll" -parallel none -noshadow 2>&1)
+  printf '%s\n' "$out"
   line=$(grep -E "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" <<<"$out" | tail -1)
   if [ -z "$line" ]; then failed=$((failed + 1)); continue; fi
   read -r n e f s < <(sed -E 's/.*Total: ([0-9]+), Errors: ([0-9]+), Failed: ([0-9]+), Skipped: ([0-9]+).*/\1 \2 \3 \4/' <<<"$line")
