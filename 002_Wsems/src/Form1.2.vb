@@ -24,6 +24,7 @@ Partial Public Class Form1
             Dim S As String, SerchText As String, Replc As String, XStr As String
             For II As Integer = 0 To HScrolledListBox_B.Items.Count - 1
                 S = CStr(HScrolledListBox_B.Items(II))
+                If S = "c" Then Continue For
                 SerchText = S.Substring(8, 4)
                 ' The removed row's number is K + 2. For example, with 5 rows, removing index 2
                 ' gives K = 1 and row number 3. References to 3 become 5, one past the 4 remaining
