@@ -13,8 +13,12 @@ for p in tests/*Tests/*.vbproj; do
   dotnet build "$p" -nologo -v q -clp:ErrorsOnly || exit 1
 done
 if [ -z "${DISPLAY:-}" ]; then
-  Xvfb :97 -screen 0 1600x1000x24 >/dev/null 2>&1 &
-  xvfb=$!; trap 'kill $xvfb' EXIT; export DISPLAY=:97; sleep 2
+  # Xvfb picks a free display and writes its number into the file.
+  dfile=$(mktemp)
+  Xvfb -displayfd 5 -screen 0 1600x1000x24 5>"$dfile" 2>/dev/null &
+  xvfb=$!; trap 'kill $xvfb; rm -f "$dfile"' EXIT
+  for i in $(seq 100); do [ -s "$dfile" ] && break; sleep 0.1; done
+  export DISPLAY=":$(cat "$dfile")"
 fi
 runner="$(dotnet nuget locals global-packages -l | sed 's/^[^:]*: *//')/xunit.runner.console/2.9.3/tools/net48"
 passed=0; failed=0
