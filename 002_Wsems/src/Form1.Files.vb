@@ -41,19 +41,6 @@ Partial Public Class Form1
         If Cancel_M.Visible Then Add_M0.Visible = True
     End Sub
 
-    Private Sub Button_L2_Click(sender As Object, e As EventArgs) Handles Button_L2.Click
-        ksb = 0
-        Form6.Show()
-        Form6.Button_draw.Visible = False
-        If ListBox_L2.Items.Count > 0 Then
-            Form6.TextBox_sb1.Text = ListBox_L2.Items.Item(ListBox_L2.Items.Count - 1) + 1
-        Else
-            Form6.TextBox_sb1.Text = 1
-        End If
-        Form6.RadioButton_sb1.Checked = True
-        Sub_read()
-    End Sub
-
     Private Sub Button_exit_Click(sender As Object, e As EventArgs) Handles Button_exit.Click
         Form7.Hide()
         Form9.Hide()

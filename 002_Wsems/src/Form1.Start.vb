@@ -8,6 +8,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         AddHandler Button_F2.Click, AddressOf Button_F2_Click
+        ' The restriction rows' sub.dat button: ListBox_L2 holds the same block numbers as ListBox_F2.
+        AddHandler Button_L2.Click, AddressOf Button_F2_Click
         AddHandler Button_M2.Click, AddressOf Button_M2_Click
         AddHandler CheckBox_F.CheckedChanged, AddressOf CheckBox_F_CheckedChanged
         AddHandler CheckBox_L.CheckedChanged, AddressOf CheckBox_L_CheckedChanged
