@@ -21,8 +21,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Setup()
-        ' path1 starts empty on every call; path is not reset here and keeps its last value when
-        ' no panel is selected.
+        ' path and path1 start empty on every call, so a set without a file gets msg_c3 below.
+        path = ""
         path1 = ""
         ' An empty second file box turns off both of its options, so they cannot stay on without a
         ' file.

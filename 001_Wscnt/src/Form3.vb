@@ -14,11 +14,13 @@ Public Class Form3
         Cursor.Current = Cursors.WaitCursor
 
         With ListBox1
-            ' SelectedIndex is the lowest selected row and moves after each removal. The loop
-            ' therefore runs until nothing is selected.
-            Do While .SelectedIndex > -1
-                .Items.RemoveAt(.SelectedIndex)
-            Loop
+            ' The selection is taken and cleared first, then the rows go from the last one up, so
+            ' the indexes still hold (Mono's list does not shift its selection on a removal).
+            Dim sel() As Integer = .SelectedIndices.Cast(Of Integer)().ToArray()
+            .ClearSelected()
+            For i = sel.Length - 1 To 0 Step -1
+                .Items.RemoveAt(sel(i))
+            Next
         End With
 
         ListBox1.SelectedItems.Clear()

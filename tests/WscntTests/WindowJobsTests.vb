@@ -12,6 +12,7 @@ Public Class WindowJobsTests
     Private ReadOnly exePth As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "wscnt.pth")
     Private ReadOnly cwd As String = Directory.GetCurrentDirectory()
     Private ReadOnly f As Form1
+    Private ReadOnly said As New List(Of String)
 
     Sub New()
         Directory.CreateDirectory(dir)
@@ -61,6 +62,7 @@ Public Class WindowJobsTests
         AddHandler t.Tick, Sub()
                                For Each w As Form In Application.OpenForms.Cast(Of Form).ToArray()
                                    If Not w.Modal Then Continue For
+                                   said.Add(CStr(w.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(w)))
                                    Dim name = w.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
                                    If name Is Nothing Or file Is Nothing Then w.Close() : Continue For
                                    name.Text = file
@@ -139,6 +141,14 @@ Public Class WindowJobsTests
         Draw()
         Assert.Equal(0, Count(f.PictureBoxA.Image, 0, 1, Red))
         Assert.True(Count(f.PictureBoxA.Image, 0, 0.4, Function(c) c.R < 40 And c.G < 40 And c.B < 40) > 1000)
+        ' A set without a file name says so, instead of drawing the set before's file.
+        Raise(f.Label1b, "Click", EventArgs.Empty)
+        Using Answer()
+            f.Button_draw.PerformClick()
+        End Using
+        Assert.Equal({f.msg_c3}, said)
+        Assert.Null(f.PictureBoxB.Image)
+        Raise(f.Label1a, "Click", EventArgs.Empty)
         ' A missing file paints nothing and says so.
         f.TextBox1a.Text = data & "x"
         Using Answer()
@@ -276,6 +286,12 @@ Public Class WindowJobsTests
         ed.Add.PerformClick()
         Assert.Equal("         4         3       1.0       1.0         0         0", ed.ListBox1.Items(0))
         Assert.Equal(4, ed.ListBox1.Items.Count)
+        ' Remove takes the selected rows alone.
+        Dim rows = ed.ListBox1.Items.Cast(Of String).ToArray()
+        ed.ListBox1.Items.Add(rows(1))
+        ed.ListBox1.SetSelected(3, True) : ed.ListBox1.SetSelected(4, True)
+        ed.Rm.PerformClick()
+        Assert.Equal(rows.Take(3), ed.ListBox1.Items.Cast(Of String))
         Dim saved = Path.Combine(dir, "i_xe.out")
         Using Answer(saved)
             ed.Save.PerformClick()
