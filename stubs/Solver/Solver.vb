@@ -31,9 +31,9 @@ Module Solver
             Afm()
         Else
             Run(name)
-            ' The results open in Wscnt's mode for this solver (wsf_xz <step> <kuse> etc.).
+            ' The results open in Wscnt's mode for this solver: <mode> <frame 0> <step> <kuse>.
             If name <> "ems" And args.Length > 0 And File.Exists(Path.Combine(dir, "wscnt.exe")) Then
-                Dim ps As New ProcessStartInfo(Path.Combine(dir, "wscnt.exe"), String.Join(" ", args))
+                Dim ps As New ProcessStartInfo(Path.Combine(dir, "wscnt.exe"), args(0) & " 0 " & String.Join(" ", args.Skip(1)))
                 ps.UseShellExecute = False : ps.WorkingDirectory = dir
                 Process.Start(ps)
             End If
