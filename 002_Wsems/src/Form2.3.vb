@@ -11,11 +11,11 @@ Partial Public Class Form2
 
     ''' <summary>
     ''' When one plane's radio button becomes disabled, the other is enabled and checked, so one
-    ''' plane always stays selectable.
+    ''' plane always stays selectable. A dialog that disables the whole form leaves the plane.
     ''' </summary>
     Private Sub RadioButton_xz_EnabledChanged(sender As Object, e As EventArgs) Handles RadioButton_xz.EnabledChanged
         ' When x-z is disabled, y-z is enabled and checked.
-        If RadioButton_xz.Enabled = False Then
+        If RadioButton_xz.Enabled = False And Me.Enabled Then
             RadioButton_yz.Enabled = True
             RadioButton_yz.Checked = True
         End If
@@ -27,7 +27,7 @@ Partial Public Class Form2
     End Sub
     Private Sub RadioButton_yz_EnabledChanged(sender As Object, e As EventArgs) Handles RadioButton_yz.EnabledChanged
         ' When y-z is disabled, x-z is enabled and checked.
-        If RadioButton_yz.Enabled = False Then
+        If RadioButton_yz.Enabled = False And Me.Enabled Then
             RadioButton_xz.Enabled = True
             RadioButton_xz.Checked = True
         End If

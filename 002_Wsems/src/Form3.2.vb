@@ -407,10 +407,11 @@ Partial Public Class Form3
     End Sub
 
     ''' <summary>
-    ''' When xz becomes unavailable, yz is selected and the y-side inputs are enabled.
+    ''' When xz becomes unavailable, yz is selected and the y-side inputs are enabled. A dialog that
+    ''' disables the whole form leaves the plane.
     ''' </summary>
     Private Sub RadioButton_xz_EnabledChanged(sender As Object, e As EventArgs) Handles RadioButton_xz.EnabledChanged
-        If RadioButton_xz.Enabled = False Then
+        If RadioButton_xz.Enabled = False And Me.Enabled Then
             RadioButton_yz.Enabled = True
             RadioButton_yz.Checked = True
             Form1.TextBox_S4.Enabled = True
@@ -425,7 +426,7 @@ Partial Public Class Form3
     ''' inputs are enabled.
     ''' </summary>
     Private Sub RadioButton_yz_EnabledChanged(sender As Object, e As EventArgs) Handles RadioButton_yz.EnabledChanged
-        If RadioButton_yz.Enabled = False Then
+        If RadioButton_yz.Enabled = False And Me.Enabled Then
             RadioButton_xz.Enabled = True
             RadioButton_xz.Checked = True
             Form1.TextBox_S3.Enabled = True

@@ -355,11 +355,11 @@ label_99:
 
     ''' <summary>
     ''' Whenever one plane is disabled, the other is enabled and checked, so a plane stays selected
-    ''' for Run_Click.
+    ''' for Run_Click. A dialog that disables the whole form leaves the plane.
     ''' </summary>
     Private Sub RadioButton_xz_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton_xz.EnabledChanged
 
-        If RadioButton_xz.Enabled = False Then
+        If RadioButton_xz.Enabled = False And Me.Enabled Then
             RadioButton_yz.Enabled = True
             RadioButton_yz.Checked = True
         End If
@@ -371,7 +371,7 @@ label_99:
 
     Private Sub RadioButton_yz_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton_yz.EnabledChanged
 
-        If RadioButton_yz.Enabled = False Then
+        If RadioButton_yz.Enabled = False And Me.Enabled Then
             RadioButton_xz.Enabled = True
             RadioButton_xz.Checked = True
         End If
