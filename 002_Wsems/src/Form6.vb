@@ -1013,12 +1013,12 @@ Partial Public Class Form6
         For i = 0 To ListBox1.Items.Count - 1
             clm1 = CStr(ListBox1.Items(i))
             ' The key is the block number plus the original position. For example, label "P 007"
-            ' at position 3 gives " 007.0003". The P or A prefix is left out, so both kinds of
-            ' block sort by number alone.
-            STR1 = clm1.Substring(1, 4) + "." + i.ToString("0000")
+            ' or "    7" at position 3 gives "0007.0003". The P or A prefix and the padding are left
+            ' out, so both kinds of block sort by number alone.
+            STR1 = CInt(Val(clm1.Substring(1, 4))).ToString("0000") + "." + i.ToString("0000")
             ListBox1d.Items.Add(STR1)
         Next i
-        ' Sorted compares the keys as strings. The number is right-aligned in four characters, so
+        ' Sorted compares the keys as strings. The number is zero-padded to four digits, so
         ' string order matches numeric order from 0 to 9999. The ".index" suffix keeps blocks with
         ' equal numbers in their old order.
         ListBox1d.Sorted = True
