@@ -28,7 +28,7 @@ Public Class Form8
         ListBox_name.Items.Clear()
         stxt.Clear()
         For i As Integer = 0 To CInt(NumericUpDown1.Value) - 1
-            Dim sv As String = (CSng(TextBox1.Text) + i * CSng(TextBox2.Text)).ToString(If(tag = "th", "###0.0##", "##0.0###")).Trim
+            Dim sv As String = (Val(TextBox1.Text) + i * Val(TextBox2.Text)).ToString(If(tag = "th", "###0.0##", "##0.0###")).Trim
             Dim s() As String = CType(lines.Clone(), String())
             Dim blk As String = ""
             For j As Integer = 1 To s.Length - 1
