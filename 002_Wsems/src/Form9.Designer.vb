@@ -32,7 +32,6 @@ Partial Class Form9
         Button4 = New System.Windows.Forms.Button()
         Button5 = New System.Windows.Forms.Button()
         TextBox3 = New System.Windows.Forms.TextBox()
-        SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
         ToolTip1 = New System.Windows.Forms.ToolTip(components)
         SuspendLayout()
         '
@@ -164,6 +163,5 @@ Partial Class Form9
     Friend WithEvents Button4 As Button
     Friend WithEvents Button5 As Button
     Friend WithEvents TextBox3 As TextBox
-    Friend WithEvents SaveFileDialog1 As SaveFileDialog
     Friend WithEvents ToolTip1 As ToolTip
 End Class

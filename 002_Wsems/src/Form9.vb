@@ -16,13 +16,6 @@ Public Class Form9
         Clipboard.SetText(s)
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        SaveFileDialog1.FileName = Fname()
-        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            System.IO.File.WriteAllText(SaveFileDialog1.FileName, RichTextBox1.Text, System.Text.Encoding.GetEncoding("shift_jis"))
-        End If
-    End Sub
-
     ' Draws the file in wscnt, started with the file's name as its mode (i_xy, a_xz, i_far, ...).
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Shell(CurDir() & "\wscnt.exe " & System.IO.Path.GetFileNameWithoutExtension(Fname()) & " 0 0 " & CStr(kuse), AppWinStyle.NormalFocus)
