@@ -34,7 +34,11 @@ Public Class SequenceTests
         Dim s() As String = Open()
         f8.RadioButton_tk.Checked = True
         f8.TextBox_tk.Text = "3"
-        f8.TextBox1.Text = "0.8" : f8.TextBox2.Text = "-0.25" : f8.NumericUpDown1.Value = 2
+        f8.TextBox1.Text = "" : f8.TextBox2.Text = "-0.25" : f8.NumericUpDown1.Value = 2
+        f8.Convert.PerformClick()
+        ' A blank box counts as 0.
+        Assert.Equal({"wsf_tk0.0.dat", "wsf_tk-0.25.dat"}, f8.ListBox_name.Items.Cast(Of String).ToArray())
+        f8.TextBox1.Text = "0.8"
         f8.Convert.PerformClick()
         Assert.Equal({"wsf_tk0.8.dat", "wsf_tk0.55.dat"}, f8.ListBox_name.Items.Cast(Of String).ToArray())
         f8.TextBox3.Text = dir : Enter()

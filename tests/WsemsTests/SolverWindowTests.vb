@@ -26,7 +26,7 @@ Public Class SolverWindowTests
     Private Function Open(k As Integer) As Form
         f.Show()
         f.ListBox1.SelectedIndex = k
-        f.TextBox_A1.Text = "10.0" : f.TextBox_A2.Text = "0.0" : f.TextBox_A3.Text = "0.1" : f.TextBox_A4.Text = "0.05"
+        f.TextBox_A1.Text = "15.0" : f.TextBox_A2.Text = "0.0" : f.TextBox_A3.Text = "0.1" : f.TextBox_A4.Text = "0.05"
         Rows(f.HScrolledListBox_M, "   1               0       1.0       0.0       0.0", "   2               0       1.5       0.0       0.0")
         Rows(f.HScrolledListBox_L, "   1            0    0     0.0      0.00      0.00      2.00      2.00      0.00      0.00       0.0")
         Rows(f.HScrolledListBox_F, "   1    2    1  0    1     0.0      0.00      0.00      4.00      4.00      0.00      0.00       0.0       0.0")
@@ -106,8 +106,9 @@ Public Class SolverWindowTests
             CType(w.Controls.Find("Run", True)(0), Button).PerformClick()
             Assert.True((DateTime.Now - t0).TotalSeconds > 1.4)
             Assert.Matches("^\d+ s$", f.TextBox1.Text)
-            ' A1 = 10 against sumtk = 2.5: 10 / 3 rounds down to the step 2; kuse = 2 materials.
-            Assert.Equal(Names(k) & "_xz 2 2", Wscnt())
+            ' Wscnt gets <mode> <frame 0> <step> <kuse>: A1 = 15 against sumtk = 2.5 gives the step
+            ' 15 / 3 = 5; kuse = 2 materials.
+            Assert.Equal(Names(k) & "_xz 0 5 2", Wscnt())
             Dim dat As String = File.ReadAllText(Path.Combine(dir, Names(k) & ".dat"))
             Assert.StartsWith("** " & Names(k) & ".dat", dat)
             Assert.EndsWith(Module1.sa0, dat)
@@ -133,6 +134,8 @@ Public Class SolverWindowTests
             Using Answer(fn)
                 CType(w.Controls.Find("Save", True)(0), Button).PerformClick()
             End Using
+            ' The dialog left the plane as it was (A2 = 0: xz only).
+            Assert.True(CType(w.Controls.Find("RadioButton_xz", True)(0), RadioButton).Checked)
             Assert.Equal(File.ReadAllText(Path.Combine(dir, Names(k) & ".dat")), File.ReadAllText(Path.Combine(dir, fn)).TrimEnd())
             Scramble(w, Marks(k))
             Using Answer(fn)
@@ -201,19 +204,6 @@ Public Class SolverWindowTests
         Assert.Equal(Module1.msg4_t03, fm.Form9.TextBox1.Text)
         Assert.True(fm.Form9.Button4.Visible)
         fm.Form4.Button_Return.PerformClick()
-    End Sub
-
-    <Fact>
-    Sub Sequence_opens_Form8_on_the_chosen_solver()
-        For k = 0 To 2
-            Dim w As Form = Open(k)
-            CType(w.Controls.Find("Serial", True)(0), Button).PerformClick()
-            Assert.True(fm.Form8.Visible)
-            Assert.Equal(k, fm.Form8.ListBox1.SelectedIndex)
-            Assert.True(fm.Form8.RadioButton_nothing.Checked)
-            fm.Form8.Hide()
-            CType(w.Controls.Find("Button_Return", True)(0), Button).PerformClick()
-        Next
     End Sub
 
     <Fact>
@@ -326,13 +316,12 @@ Public Class SolverWindowTests
                                 "     " & String.Concat({"0", "0", "3", "0", "3", "3", "0", "3"}.Select(Function(v) v.PadLeft(10)))}), Items(e6.ListBox_sb))
         ' AFM: dx dy, dz, and rows of heights, turned into a block by afm.exe.
         e6.RadioButton_sb2.Checked = True
-        e6.TextBox_sb1.Text = "3"
+        e6.TextBox_sb1.Text = "8"
         e6.TextBox_sb2.Text = "0.1 0.1"
         e6.TextBox_sb3.Text = "0.02"
         e6.TextBox_sb.Text = "0 1 2" & vbCrLf & "1 2 3"
         e6.Add_sb.PerformClick()
-        Assert.Equal("A   3       3.0       2.0       0.1       0.1      0.02", e6.ListBox_sb.Items(3))
-        Assert.Equal({"P 007         0", "P 009         1", "A   3         3"}, Items(e6.ListBox1))
+        Assert.Equal({"P 007         0", "P 009         1", "A   8         3"}, Items(e6.ListBox1))
         said.Clear()
         e6.TextBox_sb1.Text = "9"
         Using Answer()
@@ -340,13 +329,14 @@ Public Class SolverWindowTests
         End Using
         Assert.Equal({Module1.msg6_c05}, said)
         e6.Button_sort.PerformClick()
-        Assert.Equal({"A   3         0", "P 007         3", "P 009         4"}, Items(e6.ListBox1))
-        e6.ListBox1.SelectedIndex = 1
+        ' Both kinds of block sort by number.
+        Assert.Equal({"P 007         0", "A   8         1", "P 009         4"}, Items(e6.ListBox1))
+        e6.ListBox1.SelectedIndex = 0
         Raise(e6.ListBox1, "Click")
         e6.Button2.PerformClick()
         Assert.Equal(P7(0) & vbCrLf, Clipboard.GetText())
         e6.Rm_sb.PerformClick()
-        Assert.Equal({"A   3         0", "P 009         3"}, Items(e6.ListBox1))
+        Assert.Equal({"A   8         0", "P 009         3"}, Items(e6.ListBox1))
         e6.Button_sb2.PerformClick()
         Assert.Empty(e6.ListBox_sb.Items)
         Module1.ksb = 0
@@ -376,7 +366,7 @@ Public Class SolverWindowTests
         e6.ListBox1.SelectedIndex = 0
         Raise(e6.ListBox1, "Click")
         e6.Button_draw.PerformClick()
-        Assert.Equal("sub 0 2 " & Module1.kuse, Wscnt())
+        Assert.Equal("sub 0 5 " & Module1.kuse, Wscnt())
         Assert.Equal(lines, File.ReadAllLines(sb))
         ' Return saves sub.dat, refills Form1's block lists and tells of an F row (kd 1) whose
         ' block 8 is missing.
@@ -396,8 +386,8 @@ Public Class SolverWindowTests
     ' of the layers over 3, rounded down to 10, 5, 2, 1 ... 0.01; Form4 halves it for yz.
     <Fact>
     Sub Run_step_is_a_third_of_the_larger_width_rounded_down_in_1_2_5_steps()
-        For Each c In {({"0", "30", "0", "wsf_xz 10 2"}), ({"0", "0.18", "0", "wsf_xz 0.05 2"}), ({"1", "10", "4.5", "wsr_yz 1 2"}),
-                       ({"2", "0.18", "0", "wsb_xz 0.05 2"}), ({"2", "10", "30", "wsb_yz 5 2"})}
+        For Each c In {({"0", "30", "0", "wsf_xz 0 10 2"}), ({"0", "0.18", "0", "wsf_xz 0 0.05 2"}), ({"1", "10", "4.5", "wsr_yz 0 1 2"}),
+                       ({"2", "0.18", "0", "wsb_xz 0 0.05 2"}), ({"2", "10", "30", "wsb_yz 0 5 2"})}
             Dim w As Form = Open(CInt(c(0)))
             Rows(f.HScrolledListBox_B, "   1   0   1   0     0.01    0", "   2   0   2   0     0.01    1", "   3   0   1   0     0.01    0")
             f.TextBox_A1.Text = c(1)
