@@ -225,71 +225,16 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub ListBox2_DoubleClick(sender As Object, e As EventArgs) Handles ListBox2.DoubleClick
         Dim i As Integer = ListBox2.SelectedIndex
-        Dim fn As String = "", gpfn As String = ""
-        Form9.Hide()
-        Form10.Hide()
-        Form9.Show()
-        Form9.StartPosition = FormStartPosition.Manual
-        Form9.Location = Me.Location + New Size(528, 0)
-        Form9.Button2.Visible = True
-        Form9.CheckBox1.Visible = True
-        Form9.Button3.Visible = False
-        Form9.Button4.Visible = False
-        Form9.Button5.Visible = False
-        ' Items 0 to 17 are the file names; the last item names no file.
-        If i >= 0 And i <= 17 Then
-            fn = CurDir & "\" & CStr(ListBox2.Items(i))
-            Form9.TextBox1.Text = {msg1_t00, msg1_t01, msg1_t02, msg1_t03, msg1_t04, msg1_t05, msg1_t06, msg1_t07, msg1_t08,
-                msg1_t09, msg1_t10, msg1_t11, msg1_t12, msg1_t13, msg1_t14, msg1_t15, msg1_t16, msg1_t17}(i)
-        End If
-        If i >= 3 And i <= 17 Then
-            gpfn = CurDir & "\picture\1_t" & i.ToString("00") & ".png"
-            Form9.Button4.Visible = True
-        End If
-
-        If File.Exists(gpfn) Then
-            Form10.Show()
-            Form10.StartPosition = FormStartPosition.Manual
-            Form10.Location = Form9.Location + New Size(395, 0)
-            Form10.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-            Form10.PictureBox1.Image = Bitmap.FromFile(gpfn)
-            Using bmp As Image = Image.FromStream(New FileStream(gpfn, FileMode.Open, FileAccess.Read))
-                Form10.PictureBox1.Height = CInt((Form7.PictureBox1.Width * bmp.Height) / bmp.Width)
-            End Using
-            Form10.Height = Form10.PictureBox1.Height + 50
-        Else
-            Form10.PictureBox1.Height = 0
-            Form10.Hide()
-        End If
-
         kfrm = 1
-        Form9.TextBox3.Text = fn
-        If File.Exists(fn) Then
-            Dim sr As New StreamReader(fn)
-            If New FileInfo(fn).Length > 655710878 Then
-                MessageBox.Show(msg1_c17, "Caution", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Dim res As String = ""
-                For j = 1 To 2000
-                    res = res & sr.ReadLine() & vbCrLf
-                Next j
-                Form9.RichTextBox1.Text = res
-            Else
-                Form9.RichTextBox1.Text = sr.ReadToEnd
-            End If
-            Form9.RichTextBox1.Height = 393
-            sr.Close()
+        ' Items 0 to 17 are the file names; the last item names no file. Items 3 to 17 can be
+        ' drawn and have a picture 1_tNN.png.
+        If i >= 0 And i <= 17 Then
+            View9(Me, 528, CurDir & "\" & CStr(ListBox2.Items(i)), {msg1_t00, msg1_t01, msg1_t02, msg1_t03, msg1_t04, msg1_t05, msg1_t06,
+                msg1_t07, msg1_t08, msg1_t09, msg1_t10, msg1_t11, msg1_t12, msg1_t13, msg1_t14, msg1_t15, msg1_t16, msg1_t17}(i),
+                If(i >= 3, CurDir & "\picture\1_t" & i.ToString("00") & ".png", ""), i >= 3)
         Else
-            Form9.RichTextBox1.Text = ""
-            Form9.RichTextBox1.Height = 0
+            View9(Me, 528, "", Form9.TextBox1.Text, "", False)
         End If
-        If Form9.RichTextBox1.Text = "" Then
-            Form9.Button2.Visible = False
-            Form9.CheckBox1.Visible = False
-            Form9.Button3.Visible = False
-            Form9.Button4.Visible = False
-        End If
-        Scl9()
-        Form9.Height = Form9.TextBox1.Height + Form9.RichTextBox1.Height + 75
     End Sub
 
     Private Sub ListBox2_MouseEnter(sender As Object, e As EventArgs) Handles ListBox2.MouseEnter
@@ -304,18 +249,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ListBox2_DrawItem(sender As Object, e As DrawItemEventArgs) Handles ListBox2.DrawItem
-        e.DrawBackground()
-        If (e.State And DrawItemState.Selected) <> DrawItemState.Selected Then
-            e.Graphics.FillRectangle(Brushes.White, New RectangleF(e.Bounds.X, e.Bounds.Y, e.Bounds.Width, e.Bounds.Height))
-        Else
-            e.Graphics.FillRectangle(Brushes.PeachPuff, New RectangleF(e.Bounds.X, e.Bounds.Y, e.Bounds.Width, e.Bounds.Height))
-        End If
-        Using sb As New SolidBrush(Color.Black)
-            Using f As New Font(e.Font, FontStyle.Regular)
-                e.Graphics.DrawString(CStr(ListBox2.Items(e.Index)), f, sb, e.Bounds.X, e.Bounds.Y)
-            End Using
-        End Using
-        e.DrawFocusRectangle()
+        Row_draw(ListBox2, e)
     End Sub
 
 End Class

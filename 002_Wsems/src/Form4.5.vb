@@ -167,68 +167,15 @@ Partial Public Class Form4
     ''' Items 3 to 15 can be drawn, and items 3 to 14 have a picture 4_tNN.png.
     ''' </summary>
     Private Sub ListBox2_DoubleClick(sender As Object, e As EventArgs) Handles ListBox2.DoubleClick
-        Form9.Hide()
-        Form10.Hide()
-        Form9.Show()
-        Form9.StartPosition = FormStartPosition.Manual
-        Form9.Location = Me.Location + New Size(285, 0)
         Dim k As Integer = ListBox2.SelectedIndex
-        Dim fn As String = ""
-        Dim png As String = ""
-        Form9.Button2.Visible = True
-        Form9.CheckBox1.Visible = True
-        Form9.Button3.Visible = False
-        Form9.Button4.Visible = (k >= 3)
-        Form9.Button5.Visible = False
-        If k >= 0 Then
-            fn = CurDir & "\" & CStr(ListBox2.Items(k))
-            Form9.TextBox1.Text = {msg4_t00, msg4_t01, msg4_t02, msg4_t03, msg4_t04, msg4_t05, msg4_t06, msg4_t07,
-                msg4_t08, msg4_t09, msg4_t10, msg4_t11, msg4_t12, msg4_t13, msg4_t14, msg4_t15}(k)
-            If k >= 3 And k <= 14 Then png = CurDir & "\picture\4_t" & k.ToString("00") & ".png"
-        End If
-        If File.Exists(png) Then
-            Form10.Hide()
-            Form10.Show()
-            Form10.StartPosition = FormStartPosition.Manual
-            Form10.Location = Form9.Location + New Size(395, 0)
-            Form10.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-            Form10.PictureBox1.Image = Image.FromFile(png)
-            Using img As Image = Image.FromStream(New FileStream(png, FileMode.Open, FileAccess.Read))
-                Form10.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
-            End Using
-            Form10.Height = Form10.PictureBox1.Height + 50
-        Else
-            Form10.PictureBox1.Height = 0
-            Form10.Hide()
-        End If
         kfrm = 4
-        Form9.TextBox3.Text = fn
-        If File.Exists(fn) Then
-            Using sr As New StreamReader(fn)
-                If New FileInfo(fn).Length > 655710878 Then
-                    MessageBox.Show(msg1_c17, "Caution", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    Dim txt As String = ""
-                    For i As Integer = 1 To 2000
-                        txt = txt & sr.ReadLine & vbCrLf
-                    Next
-                    Form9.RichTextBox1.Text = txt
-                Else
-                    Form9.RichTextBox1.Text = sr.ReadToEnd
-                End If
-            End Using
-            Form9.RichTextBox1.Height = 393
+        If k < 0 Then
+            View9(Me, 285, "", Form9.TextBox1.Text, "", False)
         Else
-            Form9.RichTextBox1.Text = ""
-            Form9.RichTextBox1.Height = 0
+            View9(Me, 285, CurDir & "\" & CStr(ListBox2.Items(k)), {msg4_t00, msg4_t01, msg4_t02, msg4_t03, msg4_t04, msg4_t05, msg4_t06, msg4_t07,
+                msg4_t08, msg4_t09, msg4_t10, msg4_t11, msg4_t12, msg4_t13, msg4_t14, msg4_t15}(k),
+                If(k >= 3 And k <= 14, CurDir & "\picture\4_t" & k.ToString("00") & ".png", ""), k >= 3)
         End If
-        If Form9.RichTextBox1.Text = "" Then
-            Form9.Button2.Visible = False
-            Form9.CheckBox1.Visible = False
-            Form9.Button3.Visible = False
-            Form9.Button4.Visible = False
-        End If
-        Scl9()
-        Form9.Height = Form9.TextBox1.Height + Form9.RichTextBox1.Height + 75
     End Sub
 
     Private Sub ListBox2_MouseEnter(sender As Object, e As EventArgs) Handles ListBox2.MouseEnter
@@ -244,17 +191,6 @@ Partial Public Class Form4
 
     ' ListBox2 and ListBox_G3: white rows, the selected one PeachPuff, black text.
     Private Sub ListBox2_DrawItem(sender As Object, e As DrawItemEventArgs) Handles ListBox2.DrawItem, ListBox_G3.DrawItem
-        e.DrawBackground()
-        If (e.State And DrawItemState.Selected) <> DrawItemState.Selected Then
-            e.Graphics.FillRectangle(Brushes.White, New RectangleF(e.Bounds.X, e.Bounds.Y, e.Bounds.Width, e.Bounds.Height))
-        Else
-            e.Graphics.FillRectangle(Brushes.PeachPuff, New RectangleF(e.Bounds.X, e.Bounds.Y, e.Bounds.Width, e.Bounds.Height))
-        End If
-        Using fore As New SolidBrush(Color.Black)
-            Using newFont As New Font(e.Font, FontStyle.Regular)
-                e.Graphics.DrawString(CStr(sender.Items(e.Index)), newFont, fore, e.Bounds.X, e.Bounds.Y)
-            End Using
-        End Using
-        e.DrawFocusRectangle()
+        Row_draw(sender, e)
     End Sub
 End Class

@@ -227,6 +227,82 @@ Module Module1
         Form9.RichTextBox1.Top = Form9.TextBox1.Bottom
     End Sub
 
+    ''' <summary>
+    ''' The file viewer of Form1's and Form4's ListBox2: Form9 dx to the right of owner, with the
+    ''' file fn and its text, Draw (Button4) when draw; the picture png, when it is there, in Form10
+    ''' beside it. A file of over 655710878 bytes shows its first 2000 lines.
+    ''' </summary>
+    Public Sub View9(owner As Form, dx As Integer, fn As String, text As String, png As String, draw As Boolean)
+        Form9.Hide()
+        Form10.Hide()
+        Form9.Show()
+        Form9.StartPosition = FormStartPosition.Manual
+        Form9.Location = owner.Location + New Size(dx, 0)
+        Form9.Button2.Visible = True
+        Form9.CheckBox1.Visible = True
+        Form9.Button3.Visible = False
+        Form9.Button4.Visible = draw
+        Form9.Button5.Visible = False
+        Form9.TextBox1.Text = text
+        If File.Exists(png) Then
+            Form10.Show()
+            Form10.StartPosition = FormStartPosition.Manual
+            Form10.Location = Form9.Location + New Size(395, 0)
+            Form10.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Form10.PictureBox1.Image = Image.FromFile(png)
+            Using img As Image = Image.FromStream(New FileStream(png, FileMode.Open, FileAccess.Read))
+                Form10.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
+            End Using
+            Form10.Height = Form10.PictureBox1.Height + 50
+        Else
+            Form10.PictureBox1.Height = 0
+            Form10.Hide()
+        End If
+        Form9.TextBox3.Text = fn
+        If File.Exists(fn) Then
+            Using sr As New StreamReader(fn)
+                If New FileInfo(fn).Length > 655710878 Then
+                    MessageBox.Show(msg1_c17, "Caution", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    Dim txt As String = ""
+                    For i As Integer = 1 To 2000
+                        txt = txt & sr.ReadLine & vbCrLf
+                    Next
+                    Form9.RichTextBox1.Text = txt
+                Else
+                    Form9.RichTextBox1.Text = sr.ReadToEnd
+                End If
+            End Using
+            Form9.RichTextBox1.Height = 393
+        Else
+            Form9.RichTextBox1.Text = ""
+            Form9.RichTextBox1.Height = 0
+        End If
+        If Form9.RichTextBox1.Text = "" Then
+            Form9.Button2.Visible = False
+            Form9.CheckBox1.Visible = False
+            Form9.Button3.Visible = False
+            Form9.Button4.Visible = False
+        End If
+        Scl9()
+        Form9.Height = Form9.TextBox1.Height + Form9.RichTextBox1.Height + 75
+    End Sub
+
+    ' A row of a drawn file list: white, the selected one PeachPuff, black text.
+    Public Sub Row_draw(lb As ListBox, e As DrawItemEventArgs)
+        e.DrawBackground()
+        If (e.State And DrawItemState.Selected) <> DrawItemState.Selected Then
+            e.Graphics.FillRectangle(Brushes.White, New RectangleF(e.Bounds.X, e.Bounds.Y, e.Bounds.Width, e.Bounds.Height))
+        Else
+            e.Graphics.FillRectangle(Brushes.PeachPuff, New RectangleF(e.Bounds.X, e.Bounds.Y, e.Bounds.Width, e.Bounds.Height))
+        End If
+        Using fore As New SolidBrush(Color.Black)
+            Using newFont As New Font(e.Font, FontStyle.Regular)
+                e.Graphics.DrawString(CStr(lb.Items(e.Index)), newFont, fore, e.Bounds.X, e.Bounds.Y)
+            End Using
+        End Using
+        e.DrawFocusRectangle()
+    End Sub
+
     ' Loads CurDir\nk.dat into Form5 as its Open button does, without marking nk.dat edited.
     Public Sub Nk_read()
         Dim fn As String = CurDir() & "\nk.dat"
