@@ -82,14 +82,14 @@ Public Class SolverWindowTests
     End Function
 
     ' Ends the Wscnt that a run or Draw started in Wsems' folder and gives back its arguments.
-    Private Function Wscnt() As String
+    Friend Shared Function Wscnt() As String
         For Each p As Process In Process.GetProcesses()
             Dim c As String = ""
             Try
                 c = File.ReadAllText("/proc/" & p.Id & "/cmdline").Replace(vbNullChar, " ")
             Catch ex As Exception
             End Try
-            If c.Contains(dir) And c.Contains("wscnt.exe") Then p.Kill() : Return c.Substring(c.IndexOf("wscnt.exe") + 9).Trim
+            If c.Contains(Module1.CurDir()) And c.Contains("wscnt.exe") Then p.Kill() : Return c.Substring(c.IndexOf("wscnt.exe") + 9).Trim
         Next
         Return ""
     End Function
