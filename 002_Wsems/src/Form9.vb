@@ -21,6 +21,12 @@ Public Class Form9
         Shell(CurDir() & "\wscnt.exe " & System.IO.Path.GetFileNameWithoutExtension(Fname()) & " 0 0 " & CStr(kuse), AppWinStyle.NormalFocus)
     End Sub
 
+    ' Under Mono a hidden control anchored to the bottom stays where it was when the height changes:
+    ' the bottom row is put back on Button1's row.
+    Private Sub Form9_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+        Button2.Top = Button1.Top : Button4.Top = Button1.Top : CheckBox1.Top = Button1.Top + 2
+    End Sub
+
     ' The file name in TextBox3, whichever separator the path has.
     Private Function Fname() As String
         Return TextBox3.Text.Substring(TextBox3.Text.LastIndexOfAny("\/".ToCharArray) + 1)

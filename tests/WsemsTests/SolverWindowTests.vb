@@ -196,13 +196,17 @@ Public Class SolverWindowTests
             Assert.Equal({Module1.msg2_t00, Module1.msg3_t00, Module1.msg4_t00}(k), fm.Form9.TextBox1.Text)
             CType(w.Controls.Find("Button_Return", True)(0), Button).PerformClick()
         Next
-        ' Form4's outputs from item 3 on can be drawn.
+        ' Form4's outputs from item 3 on can be drawn; after a shorter view without Draw, Draw is back on Hide's row.
         Open(2)
         File.WriteAllText(Path.Combine(dir, "i_xy.out"), "1 1 1.0 1.0 0 0")
+        fm.Form4.ListBox2.SelectedIndex = 1
+        Raise(fm.Form4.ListBox2, "DoubleClick")
         fm.Form4.ListBox2.SelectedIndex = 3
         Raise(fm.Form4.ListBox2, "DoubleClick")
         Assert.Equal(Module1.msg4_t03, fm.Form9.TextBox1.Text)
         Assert.True(fm.Form9.Button4.Visible)
+        Assert.Equal(fm.Form9.Button1.Top, fm.Form9.Button4.Top)
+        Assert.InRange(fm.Form9.Button4.Bottom, 0, fm.Form9.ClientSize.Height)
         fm.Form4.Button_Return.PerformClick()
     End Sub
 
