@@ -130,6 +130,7 @@ Partial Public Class Form1
     Private Sub Button11_Click(sender As Object, e As EventArgs) Handles Button11.Click
         ' TextBoxP1 and TextBoxP2 give the box corner in picture pixels; TextBoxP3 and TextBoxP4
         ' give its width and height.
+        If Not (IsNumeric(TextBoxP1.Text) And IsNumeric(TextBoxP2.Text) And IsNumeric(TextBoxP3.Text) And IsNumeric(TextBoxP4.Text)) Then Exit Sub
         Dim x1 As Integer = TextBoxP1.Text
         Dim y1 As Integer = TextBoxP2.Text
         Dim x2 As Integer = CInt(TextBoxP3.Text) + x1
