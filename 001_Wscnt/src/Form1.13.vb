@@ -129,11 +129,14 @@ Partial Public Class Form1
 
         ' A sub-rectangle that would pass the right or bottom edge of the plot area is cut back to
         ' end at that edge.
-        If cx + dsx * nc <= sfx + wx And cy + dsy * nc <= sfy + wy Then
+        If cx + dsx * nc <= sfx + wx Then
             hx = dsx * nc
-            hy = dsy * nc
         Else
             hx = sfx + wx - cx
+        End If
+        If cy + dsy * nc <= sfy + wy Then
+            hy = dsy * nc
+        Else
             hy = sfy + wy - cy
         End If
 
