@@ -240,7 +240,7 @@ Partial Public Class Form1
                 Dim fs As New System.IO.FileStream(
                         path, System.IO.FileMode.Open,
                         System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
-                Dim reader As New System.IO.StreamReader(fs, enc)
+                Using reader As New System.IO.StreamReader(fs, enc)
                 Dim fi As System.IO.FileInfo = New System.IO.FileInfo(path)
                 Dim BufferSize0 As Long
                 ' While kread is 0, before the end marker has been seen, a checked or
@@ -310,6 +310,7 @@ Partial Public Class Form1
                         arrs = arr1(arr1.Length - 1)
                     Next
                     ReDim Preserve arr(0 To ii)
+                    arr(ii) = arrs
 
                 Else
                     '' file size is smaller than BufferSize0
@@ -317,6 +318,7 @@ Partial Public Class Form1
                      reader.ReadToEnd(), "\r\n|\n")
                 End If
                 reader.Close()
+                End Using
 
                 nl = 0
                 nrr(0) = 0
