@@ -14,9 +14,13 @@ Partial Public Class Form1
             If p.Id <> myProcess.Id Then
 
                 'パスの文字列で比較
-                If String.Compare(p.MainModule.FileName, myProcess.MainModule.FileName, True) = 0 Then
-                    Return p
-                End If
+                Try
+                    If String.Compare(p.MainModule.FileName, myProcess.MainModule.FileName, True) = 0 Then
+                        Return p
+                    End If
+                Catch ex As System.ComponentModel.Win32Exception
+                    ' Modules of this process cannot be read; move on to the next one.
+                End Try
             End If
         Next
         Return Nothing
