@@ -118,6 +118,8 @@ Partial Public Class Form1
                 ' If reading the whole file runs out of memory, only the first 2000 lines are
                 ' shown, after the caution message.
                 MessageBox.Show(msg_c7, "Caution", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                fs0.BaseStream.Seek(0, SeekOrigin.Begin)
+                fs0.DiscardBufferedData()
                 Dim ch_all As String = ""
                 For ccc = 1 To 2000
                     ch_all = ch_all + fs0.ReadLine + vbCrLf
@@ -171,6 +173,8 @@ Partial Public Class Form1
                 End If
             Catch ex2 As System.OutOfMemoryException
                 MessageBox.Show(msg_c7, "Caution", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                fs0.BaseStream.Seek(0, SeekOrigin.Begin)
+                fs0.DiscardBufferedData()
                 Dim ch_all As String = ""
                 For ccc = 1 To 2000
                     ch_all = ch_all + fs0.ReadLine + vbCrLf
@@ -223,6 +227,8 @@ Partial Public Class Form1
                 End If
             Catch ex2 As System.OutOfMemoryException
                 MessageBox.Show(msg_c7, "Caution", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                fs0.BaseStream.Seek(0, SeekOrigin.Begin)
+                fs0.DiscardBufferedData()
                 Dim ch_all As String = ""
                 For ccc = 1 To 2000
                     ch_all = ch_all + fs0.ReadLine + vbCrLf
@@ -276,6 +282,8 @@ Partial Public Class Form1
                 End If
             Catch ex2 As System.OutOfMemoryException
                 MessageBox.Show(msg_c7, "Caution", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                fs0.BaseStream.Seek(0, SeekOrigin.Begin)
+                fs0.DiscardBufferedData()
                 Dim ch_all As String = ""
                 For ccc = 1 To 2000
                     ch_all = ch_all + fs0.ReadLine + vbCrLf
@@ -327,6 +335,8 @@ Partial Public Class Form1
                 End If
             Catch ex2 As System.OutOfMemoryException
                 MessageBox.Show(msg_c7, "Caution", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                fs0.BaseStream.Seek(0, SeekOrigin.Begin)
+                fs0.DiscardBufferedData()
                 Dim ch_all As String = ""
                 For ccc = 1 To 2000
                     ch_all = ch_all + fs0.ReadLine + vbCrLf
@@ -378,6 +388,8 @@ Partial Public Class Form1
                 End If
             Catch ex2 As System.OutOfMemoryException
                 MessageBox.Show(msg_c7, "Caution", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                fs0.BaseStream.Seek(0, SeekOrigin.Begin)
+                fs0.DiscardBufferedData()
                 Dim ch_all As String = ""
                 For ccc = 1 To 2000
                     ch_all = ch_all + fs0.ReadLine + vbCrLf
@@ -393,9 +405,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Textbox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged
-        ' The text is converted implicitly to Integer for the slider value, so the box must hold a
-        ' whole number inside the slider's range.
-        HScrollBar1.Value = TextBox1.Text
+        ' The slider moves only when the box holds a whole number inside the slider's range.
+        Dim v As Integer
+        If Integer.TryParse(TextBox1.Text, v) AndAlso v >= HScrollBar1.Minimum AndAlso v <= HScrollBar1.Maximum Then HScrollBar1.Value = v
     End Sub
 
     Private Sub TextBox1_b_DoubleClick(sender As Object, e As EventArgs) Handles TextBox1_b.DoubleClick
@@ -406,7 +418,8 @@ Partial Public Class Form1
     Private Sub Textbox1_b_TextChanged(sender As Object, e As EventArgs) Handles TextBox1_b.TextChanged
         ' Also refreshes the shown lower limit in scientific format, so 0.00123 appears as
         ' 1.230e-03.
-        HScrollBar1b.Value = TextBox1_b.Text
+        Dim v As Integer
+        If Integer.TryParse(TextBox1_b.Text, v) AndAlso v >= HScrollBar1b.Minimum AndAlso v <= HScrollBar1b.Maximum Then HScrollBar1b.Value = v
         TextBox2_b.Text = Format(fmin1, "0.000e+00")
         Button_draw.BackColor = Color.FromArgb(255, 192, 192)
         TextBox2_b.Refresh()
@@ -418,7 +431,8 @@ Partial Public Class Form1
         TextBox1_a.Text = 100
     End Sub
     Private Sub Textbox1_a_TextChanged(sender As Object, e As EventArgs) Handles TextBox1_a.TextChanged
-        HScrollBar1a.Value = TextBox1_a.Text
+        Dim v As Integer
+        If Integer.TryParse(TextBox1_a.Text, v) AndAlso v >= HScrollBar1a.Minimum AndAlso v <= HScrollBar1a.Maximum Then HScrollBar1a.Value = v
         TextBox2_a.Text = Format(fmax1, "0.000e+00")
         Button_draw.BackColor = Color.FromArgb(255, 192, 192)
         TextBox2_a.Refresh()
@@ -442,7 +456,7 @@ Partial Public Class Form1
         ' Mirror of the rule above. Dragging a down to or below b pulls b to a - 1, so a = 40
         ' moves b to 39.
         If HScrollBar1a.Value <= HScrollBar1b.Value Then
-            HScrollBar1b.Value = HScrollBar1a.Value - 1
+            HScrollBar1b.Value = Math.Max(HScrollBar1a.Value - 1, HScrollBar1b.Minimum)
         End If
         TextBox1_a.Text = HScrollBar1a.Value
     End Sub
