@@ -7,10 +7,12 @@ Partial Public Class Form1
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Dim nmax As Integer = CInt(e.Argument)
 
-        Button3.ForeColor = Color.Gray
-        ' Start one step before the entered frame, so the first tick's increment lands on it:
-        ' TextBox4 10 and step 5 give 5, then 10.
-        ncnt = CInt(TextBox4.Text) - CInt(NumericUpDown3.Value)
+        Me.Invoke(New MethodInvoker(Sub()
+                                        Button3.ForeColor = Color.Gray
+                                        ' Start one step before the entered frame, so the first tick's increment lands on it:
+                                        ' TextBox4 10 and step 5 give 5, then 10.
+                                        ncnt = CInt(TextBox4.Text) - CInt(NumericUpDown3.Value)
+                                    End Sub))
 
         For ii As Integer = 1 To nmax
             If kskp = 2 Or BackgroundWorker1.CancellationPending Then
@@ -111,12 +113,14 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Cancellation is requested on press, but kstp is set only by Click.
+    ''' Cancellation is requested and kstp is set on press.
     ''' </summary>
     Private Sub Button_stop_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button_stop.MouseDown
         If BackgroundWorker1.IsBusy = True Then
 
             BackgroundWorker1.CancelAsync()
+
+            kstp = 1
 
         End If
 
