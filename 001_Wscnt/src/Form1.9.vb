@@ -10,7 +10,7 @@ Partial Public Class Form1
     Private Sub HScrollBar1b_ValueChanged(sender As Object, e As EventArgs) Handles HScrollBar1b.ValueChanged
         ' Keeps the two bars from resting on the same value. The assignment raises ValueChanged
         ' again, and that second pass finds them different.
-        If (HScrollBar1b.Value = HScrollBar1a.Value) Then HScrollBar1b.Value = HScrollBar1a.Value - 1
+        If (HScrollBar1b.Value = HScrollBar1a.Value) Then HScrollBar1b.Value = If(HScrollBar1a.Value > HScrollBar1b.Minimum, HScrollBar1a.Value - 1, HScrollBar1a.Value + 1)
         TextBox1_b.Text = HScrollBar1b.Value
     End Sub
 
@@ -490,6 +490,8 @@ Partial Public Class Form1
         TextBoxP2.Text = Ystart
     End Sub
 
+    Private lastRectB As Rectangle
+
     ''' <summary>
     ''' DrawReversibleFrame works in screen coordinates, hence PointToScreen. Drawing the same frame
     ''' a second time reverses the first.
@@ -505,15 +507,16 @@ Partial Public Class Form1
             ' Size is final minus start, negative when dragged up or left.
             Dim rect = New Rectangle(start, final - start)
 
-            ' Draw rectangle
-            ControlPaint.DrawReversibleFrame( _
-                rect, PictureBoxB.BackColor, _
+            ' Erase the previous rectangle
+            If Not lastRectB.IsEmpty Then ControlPaint.DrawReversibleFrame( _
+                lastRectB, PictureBoxB.BackColor, _
                 FrameStyle.Dashed)
 
             ' Needs to be drawn twice
             ControlPaint.DrawReversibleFrame( _
                 rect, PictureBoxB.BackColor, _
                 FrameStyle.Dashed)
+            lastRectB = rect
         End If
     End Sub
 
@@ -525,6 +528,9 @@ Partial Public Class Form1
         TextBoxP4.Text = Ywidth
         Dim start = PictureBoxB.PointToScreen(New Point(Xstart, Ystart))
         Dim final = PictureBoxB.PointToScreen(New Point(e.X, e.Y))
+
+        If Not lastRectB.IsEmpty Then ControlPaint.DrawReversibleFrame(lastRectB, PictureBoxB.BackColor, FrameStyle.Dashed)
+        lastRectB = Rectangle.Empty
 
         ' Drawn once, the thick frame stays on screen until that area is repainted or the same
         ' frame is drawn again.
@@ -551,6 +557,8 @@ Partial Public Class Form1
         TextBoxP2.Text = Ystart
     End Sub
 
+    Private lastRectC As Rectangle
+
     Private Sub PictureBoxC_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBoxC.MouseMove
         ' If Button is not pressed, then return
         If ((Control.MouseButtons And MouseButtons.Left) = _
@@ -561,15 +569,16 @@ Partial Public Class Form1
             Dim final = PictureBoxC.PointToScreen(New Point(e.X, e.Y))
             Dim rect = New Rectangle(start, final - start)
 
-            ' Draw rectangle
-            ControlPaint.DrawReversibleFrame( _
-                rect, PictureBoxC.BackColor, _
+            ' Erase the previous rectangle
+            If Not lastRectC.IsEmpty Then ControlPaint.DrawReversibleFrame( _
+                lastRectC, PictureBoxC.BackColor, _
                 FrameStyle.Dashed)
 
             ' Needs to be drawn twice
             ControlPaint.DrawReversibleFrame( _
                 rect, PictureBoxC.BackColor, _
                 FrameStyle.Dashed)
+            lastRectC = rect
         End If
     End Sub
 
@@ -582,6 +591,9 @@ Partial Public Class Form1
 
         Dim start = PictureBoxC.PointToScreen(New Point(Xstart, Ystart))
         Dim final = PictureBoxC.PointToScreen(New Point(e.X, e.Y))
+
+        If Not lastRectC.IsEmpty Then ControlPaint.DrawReversibleFrame(lastRectC, PictureBoxC.BackColor, FrameStyle.Dashed)
+        lastRectC = Rectangle.Empty
 
         ControlPaint.DrawReversibleFrame( _
  New Rectangle(start, final - start), _
