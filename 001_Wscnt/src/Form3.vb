@@ -166,9 +166,8 @@ Public Class Form3
                     ListBox1.SetSelected(DragStartIdx, True)
                     If DragStartIdx < ListBox1.Items.Count - 1 Then
                         For i = DragStartIdx + 1 To ListBox1.Items.Count - 1
-                            ' Rows shorter than 10 characters make Substring throw. The empty
-                            ' Catch then silently ends the selection at that row.
-                            If CStr(ListBox1.Items.Item(i)).Substring(0, 10).Trim = TextBox_nx.Text.Trim Then Exit For
+                            ' Rows shorter than 10 characters are compared by their whole text.
+                            If Strings.Left(CStr(ListBox1.Items.Item(i)), 10).Trim = TextBox_nx.Text.Trim Then Exit For
                             ListBox1.SetSelected(i, True)
                         Next
                     End If
@@ -235,8 +234,8 @@ Public Class Form3
             Exit Sub
         End If
 
-        ' The "c" line is added to the list itself, so it ends the saved file and stays in the
-        ' list afterwards.
+        ' The "c" line is added to the list itself, so it ends the saved file, and it is removed
+        ' from the list again after writing.
         ListBox1.Items.Add("c")
 
         PathName = SaveFileDialog1.FileName
@@ -251,6 +250,8 @@ Public Class Form3
         Next i
 
         sWriter.Close()
+
+        ListBox1.Items.RemoveAt(ListBox1.Items.Count - 1)
 
     End Sub
 
