@@ -477,6 +477,7 @@ Partial Public Class Form1
             End If
             e.DrawFocusRectangle()
         End If
+        font1.Dispose()
     End Sub
 
 End Class
