@@ -105,6 +105,7 @@ Partial Public Class Form1
 
             e.DrawFocusRectangle()
         End If
+        fnt.Dispose()
 
     End Sub
 
@@ -197,6 +198,7 @@ Partial Public Class Form1
 
             e.DrawFocusRectangle()
         End If
+        fnt.Dispose()
     End Sub
 
     ''' <summary>
@@ -258,6 +260,7 @@ Partial Public Class Form1
 
             e.DrawFocusRectangle()
         End If
+        fnt.Dispose()
     End Sub
     ''' <summary>
     ''' This list has no length guard and no enabled/disabled styling. Every item must be at least 4
@@ -301,6 +304,7 @@ Partial Public Class Form1
 
 
         e.DrawFocusRectangle()
+        fnt.Dispose()
     End Sub
 
     ''' <summary>
@@ -345,6 +349,7 @@ Partial Public Class Form1
         End Using
 
         e.DrawFocusRectangle()
+        fnt.Dispose()
     End Sub
     ''' <summary>
     ''' This list has no length guard. Every item must be at least 14 characters, or Substring
@@ -404,6 +409,7 @@ Partial Public Class Form1
 
 
         e.DrawFocusRectangle()
+        fnt.Dispose()
     End Sub
 
     ''' <summary>
@@ -443,6 +449,7 @@ Partial Public Class Form1
 
 
         e.DrawFocusRectangle()
+        fnt.Dispose()
     End Sub
 
 
@@ -463,11 +470,12 @@ Partial Public Class Form1
         Dim filename = CurDir + "\picture\1_ff00.png"
         If System.IO.File.Exists(filename) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
             Form7.PictureBox1.Image = Image.FromFile(filename)
             ' The height keeps the image aspect ratio at the box's current width. For a 400 px
             ' wide box and an 800x600 image, the height is 400 * 600 / 800 = 300. The Double
             ' result is rounded to an Integer on assignment.
-            Using myImage As Image = Image.FromStream(New FileStream(filename, FileMode.Open, FileAccess.Read))
+            Using fs As New FileStream(filename, FileMode.Open, FileAccess.Read), myImage As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = Form7.PictureBox1.Width * myImage.Height / myImage.Width
             End Using
         Else
@@ -502,8 +510,9 @@ Partial Public Class Form1
         Dim filename = CurDir + "\picture\1_l00.png"
         If System.IO.File.Exists(filename) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
             Form7.PictureBox1.Image = Image.FromFile(filename)
-            Using myImage As Image = Image.FromStream(New FileStream(filename, FileMode.Open, FileAccess.Read))
+            Using fs As New FileStream(filename, FileMode.Open, FileAccess.Read), myImage As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = Form7.PictureBox1.Width * myImage.Height / myImage.Width
             End Using
         Else
