@@ -12,7 +12,7 @@ Partial Public Class Form1
         Form9.Hide()
         Form10.Hide()
         'Check ว่าถ้าไม่มีระบบแถว Return เลย
-        If HScrolledListBox_M.Items.Count <= 0 Then Exit Sub
+        If HScrolledListBox_M.Items.Count <= 0 Or HScrolledListBox_M.SelectedIndex < 0 Then Exit Sub
         Strct()
         ' K and N are read before RemoveAt, because RemoveAt changes SelectedIndex.
         Dim K As Integer = HScrolledListBox_M.SelectedIndex - 1
@@ -119,7 +119,7 @@ Partial Public Class Form1
         Form7.Hide()
         Form9.Hide()
         Form10.Hide()
-        If HScrolledListBox_B.Items.Count <= 0 Or
+        If HScrolledListBox_B.Items.Count <= 0 Or HScrolledListBox_B.SelectedIndex < 0 Or
         HScrolledListBox_B.SelectedIndex = HScrolledListBox_B.Items.Count - 1 Then Exit Sub
 
         Strct()
@@ -147,7 +147,7 @@ Partial Public Class Form1
         Form9.Hide()
         Form10.Hide()
         'Check ว่าถ้าไม่มีระบบแถว Return เลย
-        If HScrolledListBox_B.Items.Count <= 0 Then Exit Sub
+        If HScrolledListBox_B.Items.Count <= 0 Or HScrolledListBox_B.SelectedIndex < 0 Then Exit Sub
         Strct()
         Dim N As Integer = Math.Max(HScrolledListBox_B.SelectedIndex - 1, 0)
         HScrolledListBox_B.Items.RemoveAt(HScrolledListBox_B.SelectedIndex)
@@ -232,7 +232,7 @@ Partial Public Class Form1
         Form9.Hide()
         Form10.Hide()
 
-        If HScrolledListBox_F.Items.Count <= 0 Or
+        If HScrolledListBox_F.Items.Count <= 0 Or HScrolledListBox_F.SelectedIndex < 0 Or
         HScrolledListBox_F.SelectedIndex = HScrolledListBox_F.Items.Count - 1 Then Exit Sub
 
         Strct()
@@ -289,7 +289,7 @@ Partial Public Class Form1
         Form9.Hide()
         Form10.Hide()
         'Check ว่าถ้าไม่มีระบบแถว Return เลย
-        If HScrolledListBox_F.Items.Count <= 0 Then Exit Sub
+        If HScrolledListBox_F.Items.Count <= 0 Or HScrolledListBox_F.SelectedIndex < 0 Then Exit Sub
 
 
         Strct()
@@ -389,7 +389,7 @@ Partial Public Class Form1
         Form7.Hide()
         Form9.Hide()
         Form10.Hide()
-        If HScrolledListBox_L.Items.Count <= 0 Or
+        If HScrolledListBox_L.Items.Count <= 0 Or HScrolledListBox_L.SelectedIndex < 0 Or
         HScrolledListBox_L.SelectedIndex = HScrolledListBox_L.Items.Count - 1 Then Exit Sub
 
         Strct()
@@ -437,7 +437,7 @@ Partial Public Class Form1
         Form9.Hide()
         Form10.Hide()
         'Check ว่าถ้าไม่มีระบบเลเยอร์ Return เลย
-        If HScrolledListBox_L.Items.Count <= 0 Then Exit Sub
+        If HScrolledListBox_L.Items.Count <= 0 Or HScrolledListBox_L.SelectedIndex < 0 Then Exit Sub
         Strct()
         ' K and N are read before RemoveAt. The removed L row has the number K + 2.
         Dim K As Integer = HScrolledListBox_L.SelectedIndex - 1
