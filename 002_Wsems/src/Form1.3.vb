@@ -11,7 +11,7 @@ Partial Public Class Form1
         If TextBox_A2.Text = Chr(&H2D) Or Not IsNumeric(TextBox_A2.Text) Then Exit Sub
         ' The offset in S4 may not exceed half of A2. For example, A2 = 10 and S4 = -6 gives |-6|
         ' > 5, so S4 is reset.
-        If TextBox_S4.Enabled And TextBox_S4.Text <> "" And TextBox_A2.Text <> 0 Then
+        If TextBox_S4.Enabled And TextBox_S4.Text <> "" And IsNumeric(TextBox_S4.Text) And TextBox_A2.Text <> 0 Then
             If Math.Abs(CSng(TextBox_S4.Text)) > CSng(TextBox_A2.Text) / 2 Then
                 MessageBox.Show(msg1_42, "Caution", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 TextBox_S4.Text = "0.0"
@@ -194,8 +194,10 @@ Partial Public Class Form1
         ' A missing picture gives a height of 0, so the help window shrinks to fit the text alone.
         If File.Exists(imgpath) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(imgpath)
-            Using img = Image.FromStream(New FileStream(imgpath, FileMode.Open, FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New FileStream(imgpath, FileMode.Open, FileAccess.Read), img = Image.FromStream(fs)
                 ' The height keeps the image's aspect ratio at the box's width. For example, a
                 ' width of 400 and an 800×600 image give 300.
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
@@ -229,8 +231,10 @@ Partial Public Class Form1
         Dim imgpath As String = CurDir & ""
         If File.Exists(imgpath) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(imgpath)
-            Using img = Image.FromStream(New FileStream(imgpath, FileMode.Open, FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New FileStream(imgpath, FileMode.Open, FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -258,8 +262,10 @@ Partial Public Class Form1
         Dim imgpath As String = CurDir & ""
         If File.Exists(imgpath) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(imgpath)
-            Using img = Image.FromStream(New FileStream(imgpath, FileMode.Open, FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New FileStream(imgpath, FileMode.Open, FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -301,8 +307,10 @@ Partial Public Class Form1
             Dim imgpath As String = CurDir & ""
             If File.Exists(imgpath) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = Image.FromFile(imgpath)
-                Using img = Image.FromStream(New FileStream(imgpath, FileMode.Open, FileAccess.Read))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
+                Using fs As New FileStream(imgpath, FileMode.Open, FileAccess.Read), img = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
                 End Using
             Else
@@ -346,8 +354,10 @@ Partial Public Class Form1
 
             If File.Exists(imgpath) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = Image.FromFile(imgpath)
-                Using img = Image.FromStream(New FileStream(imgpath, FileMode.Open, FileAccess.Read))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
+                Using fs As New FileStream(imgpath, FileMode.Open, FileAccess.Read), img = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
                 End Using
             Else
@@ -390,8 +400,10 @@ Partial Public Class Form1
         End If
         If File.Exists(imgpath) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(imgpath)
-            Using img = Image.FromStream(New FileStream(imgpath, FileMode.Open, FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New FileStream(imgpath, FileMode.Open, FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -418,8 +430,10 @@ Partial Public Class Form1
         Dim imgpath As String = CurDir & "\picture\1_b08.png"
         If File.Exists(imgpath) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(imgpath)
-            Using img = Image.FromStream(New FileStream(imgpath, FileMode.Open, FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New FileStream(imgpath, FileMode.Open, FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -442,8 +456,10 @@ Partial Public Class Form1
             Dim imgpath As String = CurDir & ""
             If File.Exists(imgpath) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = Image.FromFile(imgpath)
-                Using img = Image.FromStream(New FileStream(imgpath, FileMode.Open, FileAccess.Read))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
+                Using fs As New FileStream(imgpath, FileMode.Open, FileAccess.Read), img = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
                 End Using
             Else
@@ -473,8 +489,10 @@ Partial Public Class Form1
         Dim imgpath As String = CurDir & "\picture\1_f00.png"
         If File.Exists(imgpath) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(imgpath)
-            Using img = Image.FromStream(New FileStream(imgpath, FileMode.Open, FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New FileStream(imgpath, FileMode.Open, FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -486,11 +504,11 @@ Partial Public Class Form1
         Form7.Height = Form7.TextBox1.Height + Form7.PictureBox1.Height + 42
     End Sub
     Private Sub TextBox_F_TextChanged(sender As Object, e As EventArgs)
-        ' An empty box becomes "0". The value is then rewritten as a whole number without group
+        ' An empty box becomes "0". A numeric value is then rewritten as a whole number without group
         ' separators, so "2.5" becomes "2" and "3.5" becomes "4" because CInt rounds halves to
         ' even. Each assignment raises this handler again until the text stops changing.
         If TextBox_F.Text = "" Then TextBox_F.Text = "0"
-        TextBox_F.Text = CInt(TextBox_F.Text).ToString("###0")
+        If IsNumeric(TextBox_F.Text) Then TextBox_F.Text = CInt(TextBox_F.Text).ToString("###0")
         If Cancel_F.Visible = True Then Add_F0.Visible = True
     End Sub
 
