@@ -81,7 +81,7 @@ Partial Public Class Form1
             Label_F8.ForeColor = Color.Red
             ' A duty of exactly zero is replaced with 0.5. Any other value already in the box is
             ' kept.
-            If CSng(TextBox_F8.Text) = 0.0 Then
+            If IsNumeric(TextBox_F8.Text) AndAlso CSng(TextBox_F8.Text) = 0.0 Then
                 TextBox_F8.Text = "0.5"
             End If
             Label_F9.Text = "G-offset"
@@ -115,12 +115,13 @@ Partial Public Class Form1
         Dim imgtxt As String = CurDir + "\picture\1_f01.png"
         If System.IO.File.Exists(imgtxt) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As System.Drawing.Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(imgtxt)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             ' The file is read again to get its pixel size. The picture box height keeps the
             ' image's aspect ratio at the box's current width. For example, a 400 px wide box and
             ' an 800x600 image give 400 * 600 / 800 = 300.
-            Using img As System.Drawing.Image = System.Drawing.Image.FromStream(
-            New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read))
+            Using fs As New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read), img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
                 Form7.PictureBox1.Height = Form7.PictureBox1.Width * img.Height / img.Width
             End Using
         Else
@@ -155,9 +156,10 @@ Partial Public Class Form1
         Dim imgtxt As String = CurDir + "\picture\1_f02.png"
         If System.IO.File.Exists(imgtxt) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As System.Drawing.Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(imgtxt)
-            Using img As System.Drawing.Image = System.Drawing.Image.FromStream(
-        New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read), img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
                 Form7.PictureBox1.Height = Form7.PictureBox1.Width * img.Height / img.Width
             End Using
         Else
@@ -187,9 +189,10 @@ Partial Public Class Form1
         Dim imgtxt As String = CurDir + "\picture\1_f03.png"
         If System.IO.File.Exists(imgtxt) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As System.Drawing.Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(imgtxt)
-            Using img As System.Drawing.Image = System.Drawing.Image.FromStream(
-        New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read), img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
                 Form7.PictureBox1.Height = Form7.PictureBox1.Width * img.Height / img.Width
             End Using
         Else
@@ -217,9 +220,10 @@ Partial Public Class Form1
         Dim imgtxt As String = CurDir + "\picture\1_f04.png"
         If System.IO.File.Exists(imgtxt) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As System.Drawing.Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(imgtxt)
-            Using img As System.Drawing.Image = System.Drawing.Image.FromStream(
-        New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read), img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
                 Form7.PictureBox1.Height = Form7.PictureBox1.Width * img.Height / img.Width
             End Using
         Else
@@ -247,9 +251,10 @@ Partial Public Class Form1
         Dim imgtxt As String = CurDir + "\picture\1_f05.png"
         If System.IO.File.Exists(imgtxt) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As System.Drawing.Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(imgtxt)
-            Using img As System.Drawing.Image = System.Drawing.Image.FromStream(
-        New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read), img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
                 Form7.PictureBox1.Height = Form7.PictureBox1.Width * img.Height / img.Width
             End Using
         Else
@@ -277,9 +282,10 @@ Partial Public Class Form1
         Dim imgtxt As String = CurDir + "\picture\1_f06.png"
         If System.IO.File.Exists(imgtxt) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As System.Drawing.Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(imgtxt)
-            Using img As System.Drawing.Image = System.Drawing.Image.FromStream(
-        New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read), img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
                 Form7.PictureBox1.Height = Form7.PictureBox1.Width * img.Height / img.Width
             End Using
         Else
@@ -308,9 +314,10 @@ Partial Public Class Form1
         Dim imgtxt As String = CurDir + "\picture\1_f07.png"
         If System.IO.File.Exists(imgtxt) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As System.Drawing.Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(imgtxt)
-            Using img As System.Drawing.Image = System.Drawing.Image.FromStream(
-        New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read), img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
                 Form7.PictureBox1.Height = Form7.PictureBox1.Width * img.Height / img.Width
             End Using
         Else
@@ -354,9 +361,10 @@ Partial Public Class Form1
         kfrm = 1
         If System.IO.File.Exists(imgtxt) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As System.Drawing.Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(imgtxt)
-            Using img As System.Drawing.Image = System.Drawing.Image.FromStream(
-        New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read), img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
                 Form7.PictureBox1.Height = Form7.PictureBox1.Width * img.Height / img.Width
             End Using
         Else
@@ -411,9 +419,10 @@ Partial Public Class Form1
         Dim imgtxt As String = CurDir + "\picture\1_f09.png"
         If System.IO.File.Exists(imgtxt) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As System.Drawing.Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(imgtxt)
-            Using img As System.Drawing.Image = System.Drawing.Image.FromStream(
-        New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read), img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
                 Form7.PictureBox1.Height = Form7.PictureBox1.Width * img.Height / img.Width
             End Using
         Else
@@ -523,9 +532,10 @@ Partial Public Class Form1
         Dim imgtxt As String = CurDir + "\picture\1_l01.png"
         If System.IO.File.Exists(imgtxt) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As System.Drawing.Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(imgtxt)
-            Using img As System.Drawing.Image = System.Drawing.Image.FromStream(
-        New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read), img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
                 Form7.PictureBox1.Height = Form7.PictureBox1.Width * img.Height / img.Width
             End Using
         Else
@@ -553,9 +563,10 @@ Partial Public Class Form1
         Dim imgtxt As String = CurDir + "\picture\1_l02.png"
         If System.IO.File.Exists(imgtxt) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As System.Drawing.Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(imgtxt)
-            Using img As System.Drawing.Image = System.Drawing.Image.FromStream(
-        New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read), img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
                 Form7.PictureBox1.Height = Form7.PictureBox1.Width * img.Height / img.Width
             End Using
         Else
@@ -583,9 +594,10 @@ Partial Public Class Form1
         Dim imgtxt As String = CurDir + "\picture\1_l03.png"
         If System.IO.File.Exists(imgtxt) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As System.Drawing.Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(imgtxt)
-            Using img As System.Drawing.Image = System.Drawing.Image.FromStream(
-        New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read), img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
                 Form7.PictureBox1.Height = Form7.PictureBox1.Width * img.Height / img.Width
             End Using
         Else
@@ -613,9 +625,10 @@ Partial Public Class Form1
         Dim imgtxt As String = CurDir + "\picture\1_l04.png"
         If System.IO.File.Exists(imgtxt) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As System.Drawing.Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(imgtxt)
-            Using img As System.Drawing.Image = System.Drawing.Image.FromStream(
-        New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(imgtxt, IO.FileMode.Open, IO.FileAccess.Read), img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
                 Form7.PictureBox1.Height = Form7.PictureBox1.Width * img.Height / img.Width
             End Using
         Else
