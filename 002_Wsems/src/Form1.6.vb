@@ -35,8 +35,10 @@ Partial Public Class Form1
 		If File.Exists(imgFile) Then
 
 			Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+			Dim oldImg As Image = Form7.PictureBox1.Image
 			Form7.PictureBox1.Image = Image.FromFile(imgFile)
-			Using img As Image = Image.FromStream(New FileStream(imgFile, IO.FileMode.Open, IO.FileAccess.Read))
+			If oldImg IsNot Nothing Then oldImg.Dispose()
+			Using fs As New FileStream(imgFile, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
 				' Keeps the picture's aspect ratio at the box width. For example, a 400-wide box
 				' with an 800x600 image gives a height of 300.
 				Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
@@ -77,8 +79,10 @@ Partial Public Class Form1
 		If File.Exists(imgFile) Then
 
 			Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+			Dim oldImg As Image = Form7.PictureBox1.Image
 			Form7.PictureBox1.Image = Image.FromFile(imgFile)
-			Using img As Image = Image.FromStream(New FileStream(imgFile, IO.FileMode.Open, IO.FileAccess.Read))
+			If oldImg IsNot Nothing Then oldImg.Dispose()
+			Using fs As New FileStream(imgFile, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
 				Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
 			End Using
 
@@ -116,8 +120,10 @@ Partial Public Class Form1
 		If File.Exists(imgFile) Then
 
 			Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+			Dim oldImg As Image = Form7.PictureBox1.Image
 			Form7.PictureBox1.Image = Image.FromFile(imgFile)
-			Using img As Image = Image.FromStream(New FileStream(imgFile, IO.FileMode.Open, IO.FileAccess.Read))
+			If oldImg IsNot Nothing Then oldImg.Dispose()
+			Using fs As New FileStream(imgFile, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
 				Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
 			End Using
 
@@ -283,6 +289,7 @@ Partial Public Class Form1
 			If bset = 0 Then Panel_B1.Enabled = False
 		Catch ex As Exception
 
+			If bset = 0 Then Panel_B1.Enabled = False
 			MessageBox.Show(msg1_c13, "Caution", MessageBoxButtons.OK)
 			Exit Sub
 		End Try
@@ -379,6 +386,7 @@ Partial Public Class Form1
 
 		Catch ex As Exception
 
+			If bset = 0 Then Panel_F1.Enabled = False
 			MessageBox.Show(msg1_c14, "Caution", MessageBoxButtons.OK)
 			Exit Sub
 		End Try
@@ -467,6 +475,7 @@ Partial Public Class Form1
 
 		Catch ex As Exception
 
+			If bset = 0 Then Panel_L1.Enabled = False
 			MessageBox.Show(msg1_c15, "Caution", MessageBoxButtons.OK)
 			Exit Sub
 		End Try
@@ -487,8 +496,10 @@ Partial Public Class Form1
 		imgFile = CurDir & ""
 		If File.Exists(imgFile) Then
 			Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+			Dim oldImg As Image = Form7.PictureBox1.Image
 			Form7.PictureBox1.Image = Image.FromFile(imgFile)
-			Using img As Image = Image.FromStream(New FileStream(imgFile, IO.FileMode.Open, IO.FileAccess.Read))
+			If oldImg IsNot Nothing Then oldImg.Dispose()
+			Using fs As New FileStream(imgFile, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
 				Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
 			End Using
 		Else
@@ -516,8 +527,10 @@ Partial Public Class Form1
 		imgFile = ""
 		If File.Exists(imgFile) Then
 			Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+			Dim oldImg As Image = Form7.PictureBox1.Image
 			Form7.PictureBox1.Image = Image.FromFile(imgFile)
-			Using img As Image = Image.FromStream(New FileStream(imgFile, IO.FileMode.Open, IO.FileAccess.Read))
+			If oldImg IsNot Nothing Then oldImg.Dispose()
+			Using fs As New FileStream(imgFile, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
 				Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
 			End Using
 		Else
@@ -545,8 +558,10 @@ Partial Public Class Form1
 		imgFile = CurDir & ""
 		If File.Exists(imgFile) Then
 			Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+			Dim oldImg As Image = Form7.PictureBox1.Image
 			Form7.PictureBox1.Image = Image.FromFile(imgFile)
-			Using img As Image = Image.FromStream(New FileStream(imgFile, IO.FileMode.Open, IO.FileAccess.Read))
+			If oldImg IsNot Nothing Then oldImg.Dispose()
+			Using fs As New FileStream(imgFile, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
 				Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
 			End Using
 		Else
@@ -574,8 +589,10 @@ Partial Public Class Form1
 		imgFile = CurDir & ""
 		If File.Exists(imgFile) Then
 			Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+			Dim oldImg As Image = Form7.PictureBox1.Image
 			Form7.PictureBox1.Image = Image.FromFile(imgFile)
-			Using img As Image = Image.FromStream(New FileStream(imgFile, IO.FileMode.Open, IO.FileAccess.Read))
+			If oldImg IsNot Nothing Then oldImg.Dispose()
+			Using fs As New FileStream(imgFile, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
 				Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
 			End Using
 		Else
