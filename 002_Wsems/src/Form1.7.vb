@@ -86,9 +86,11 @@ Partial Public Class Form1
         If System.IO.File.Exists(str4) Then
             ' 画像の読込
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(str4)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             '元画像の大きさを調べる
-            Using img As Image = Image.FromStream(New System.IO.FileStream(str4, System.IO.FileMode.Open, System.IO.FileAccess.Read))
+            Using fs As New System.IO.FileStream(str4, System.IO.FileMode.Open, System.IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 'PictureBoxの大きさに関係なくアスペクト比を保って表示する
                 Form7.PictureBox1.Height = CInt(CDbl(Form7.PictureBox1.Width * img.Height) / CDbl(img.Width))
             End Using
@@ -118,9 +120,11 @@ Partial Public Class Form1
         If System.IO.File.Exists(str4) Then
             ' 画像の読込
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(str4)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             '元画像の大きさを調べる
-            Using img As Image = Image.FromStream(New System.IO.FileStream(str4, System.IO.FileMode.Open, System.IO.FileAccess.Read))
+            Using fs As New System.IO.FileStream(str4, System.IO.FileMode.Open, System.IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 'PictureBoxの大きさに関係なくアスペクト比を保って表示する
                 Form7.PictureBox1.Height = CInt(CDbl(Form7.PictureBox1.Width * img.Height) / CDbl(img.Width))
             End Using
@@ -185,9 +189,11 @@ Partial Public Class Form1
         If System.IO.File.Exists(str4) Then
             ' 画像の読込
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(str4)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             '元画像の大きさを調べる
-            Using img As Image = Image.FromStream(New System.IO.FileStream(str4, System.IO.FileMode.Open, System.IO.FileAccess.Read))
+            Using fs As New System.IO.FileStream(str4, System.IO.FileMode.Open, System.IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 'PictureBoxの大きさに関係なくアスペクト比を保って表示する
                 Form7.PictureBox1.Height = CInt(CDbl(Form7.PictureBox1.Width * img.Height) / CDbl(img.Width))
             End Using
@@ -345,9 +351,11 @@ Partial Public Class Form1
         If System.IO.File.Exists(str4) Then
             ' 画像の読込
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(str4)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             '元画像の大きさを調べる
-            Using img As Image = Image.FromStream(New System.IO.FileStream(str4, System.IO.FileMode.Open, System.IO.FileAccess.Read))
+            Using fs As New System.IO.FileStream(str4, System.IO.FileMode.Open, System.IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 'PictureBoxの大きさに関係なくアスペクト比を保って表示する
                 Form7.PictureBox1.Height = CInt(CDbl(Form7.PictureBox1.Width * img.Height) / CDbl(img.Width))
             End Using
@@ -371,9 +379,11 @@ Partial Public Class Form1
         If System.IO.File.Exists(str4) Then
             ' 画像の読込
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(str4)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             '元画像の大きさを調べる
-            Using img As Image = Image.FromStream(New System.IO.FileStream(str4, System.IO.FileMode.Open, System.IO.FileAccess.Read))
+            Using fs As New System.IO.FileStream(str4, System.IO.FileMode.Open, System.IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 'PictureBoxの大きさに関係なくアスペクト比を保って表示する
                 Form7.PictureBox1.Height = CInt(CDbl(Form7.PictureBox1.Width * img.Height) / CDbl(img.Width))
             End Using
@@ -397,9 +407,11 @@ Partial Public Class Form1
         If System.IO.File.Exists(str4) Then
             ' 画像の読込
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(str4)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             '元画像の大きさを調べる
-            Using img As Image = Image.FromStream(New System.IO.FileStream(str4, System.IO.FileMode.Open, System.IO.FileAccess.Read))
+            Using fs As New System.IO.FileStream(str4, System.IO.FileMode.Open, System.IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 'PictureBoxの大きさに関係なくアスペクト比を保って表示する
                 Form7.PictureBox1.Height = CInt(CDbl(Form7.PictureBox1.Width * img.Height) / CDbl(img.Width))
             End Using
@@ -423,9 +435,11 @@ Partial Public Class Form1
         If System.IO.File.Exists(str4) Then
             ' 画像の読込
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(str4)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             '元画像の大きさを調べる
-            Using img As Image = Image.FromStream(New System.IO.FileStream(str4, System.IO.FileMode.Open, System.IO.FileAccess.Read))
+            Using fs As New System.IO.FileStream(str4, System.IO.FileMode.Open, System.IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 'PictureBoxの大きさに関係なくアスペクト比を保って表示する
                 Form7.PictureBox1.Height = CInt(CDbl(Form7.PictureBox1.Width * img.Height) / CDbl(img.Width))
             End Using
