@@ -108,6 +108,7 @@ Partial Public Class Form2
             Dim ff As String = Path.GetFileName(txtCur)
             ' Both settings files are written in Shift_JIS.
             Dim dataWriter As StreamWriter = New StreamWriter(txtCur, False, System.Text.Encoding.GetEncoding("shift_jis"))
+            Try
 
             title = "** wsf.dat"
             list0 = title
@@ -304,7 +305,13 @@ Partial Public Class Form2
             ' sa0 is appended after the S line, and only wsf.dat receives it.
             list0 = list0 & vbCrLf & sa0
             dataWriter.WriteLine(list0)
-            dataWriter.Close()
+            Catch
+                Form1.Button_draw.Enabled = True
+                Cursor.Current = Cursors.Default
+                Throw
+            Finally
+                dataWriter.Close()
+            End Try
 
 29:         '表示パラメータ決定
 
@@ -372,9 +379,9 @@ Partial Public Class Form2
 31:         If RadioButton_xz.Checked Then
                 ' The command is "<CurDir>\wsf.exe wsf_xz|wsf_yz <step> <kuse>". The xz plane
                 ' takes the A1-based step and the yz plane the A2-based one.
-                txts = CurDir & "\wsf.exe " & "wsf_xz " & list1 & " " & CStr(kuse)
+                txts = """" & CurDir & "\wsf.exe"" " & "wsf_xz " & list1 & " " & CStr(kuse)
             Else
-                txts = CurDir & "\wsf.exe " & "wsf_yz " & list2 & " " & CStr(kuse)
+                txts = """" & CurDir & "\wsf.exe"" " & "wsf_yz " & list2 & " " & CStr(kuse)
             End If
             ' Shell returns the process id at once without waiting for the solver; the loop below
             ' does the waiting.
@@ -384,6 +391,7 @@ Partial Public Class Form2
             Dim hProc As Long = OpenProcess(&H400, True, pid)
             Dim proc As Process = Process.GetProcessById(pid)
             Dim ec As Long
+            Run.Enabled = False
 
             Do
                 '' 外部アプリケーション終了チェック
@@ -408,6 +416,7 @@ Partial Public Class Form2
             Loop While (ec = 259)
             ' Every way out of the loop reaches this line, so the handle is always closed.
             CloseHandle(hProc)
+            Run.Enabled = True
 
 32:         Call Wsems_pth() '単位調整処理
 
