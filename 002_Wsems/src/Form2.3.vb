@@ -359,11 +359,12 @@ Partial Public Class Form2
         file_path = CurDir + "\picture\" + "2_e06.png"
         If System.IO.File.Exists(file_path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(file_path)
             ' A second stream is opened only to read the image size. The height keeps the aspect
             ' ratio at the current width. For example, a 600x400 image in a 300-wide box gets a
             ' height of 200.
-            Using img = Image.FromStream(New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read))
+            Using fs As New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -389,8 +390,9 @@ Partial Public Class Form2
         file_path = CurDir + "\picture\" + "2_e09.png"
         If System.IO.File.Exists(file_path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(file_path)
-            Using img = Image.FromStream(New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read))
+            Using fs As New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -415,8 +417,9 @@ Partial Public Class Form2
         file_path = CurDir + "\picture\" + "2_i01.png"
         If System.IO.File.Exists(file_path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(file_path)
-            Using img = Image.FromStream(New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read))
+            Using fs As New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -455,8 +458,9 @@ Partial Public Class Form2
         kfrm = 2
         If System.IO.File.Exists(file_path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(file_path)
-            Using img = Image.FromStream(New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read))
+            Using fs As New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -490,8 +494,9 @@ Partial Public Class Form2
         kfrm = 2
         If System.IO.File.Exists(file_path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(file_path)
-            Using img = Image.FromStream(New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read))
+            Using fs As New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -525,8 +530,9 @@ Partial Public Class Form2
         kfrm = 2
         If System.IO.File.Exists(file_path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(file_path)
-            Using img = Image.FromStream(New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read))
+            Using fs As New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -548,8 +554,9 @@ Partial Public Class Form2
         file_path = CurDir + "\picture\" + "2_i05.png"
         If System.IO.File.Exists(file_path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(file_path)
-            Using img = Image.FromStream(New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read))
+            Using fs As New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -573,8 +580,9 @@ Partial Public Class Form2
         file_path = CurDir + "\picture\" + "2_i06.png"
         If System.IO.File.Exists(file_path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(file_path)
-            Using img = Image.FromStream(New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read))
+            Using fs As New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
