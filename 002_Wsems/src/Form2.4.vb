@@ -19,8 +19,10 @@ Partial Public Class Form2
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
             ' This image stays on the picture box. The stream below is opened separately and only
             ' to measure the picture.
+            Dim oldImage As System.Drawing.Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(F7)
-            Using img = Image.FromStream(New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImage IsNot Nothing Then oldImage.Dispose()
+            Using fs As New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 ' The height keeps the image's aspect ratio at the box's current width. For
                 ' example, a width of 300 and an 800 x 600 image give 300 * 600 / 800 = 225. The
                 ' division is floating point and CInt rounds the result.
@@ -53,8 +55,10 @@ Partial Public Class Form2
         Dim F7 As String = CurDir & "\picture\2_i08.png"
         If System.IO.File.Exists(F7) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(F7)
-            Using img = Image.FromStream(New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -78,8 +82,10 @@ Partial Public Class Form2
         Dim F7 As String = CurDir & "\picture\2_i09.png"
         If System.IO.File.Exists(F7) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(F7)
-            Using img = Image.FromStream(New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -103,8 +109,10 @@ Partial Public Class Form2
         Dim F7 As String = CurDir & "\picture\2_i10.png"
         If System.IO.File.Exists(F7) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(F7)
-            Using img = Image.FromStream(New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -136,8 +144,10 @@ Partial Public Class Form2
             Dim F7 As String = CurDir & "\picture\2_sc01.png"
             If System.IO.File.Exists(F7) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = System.Drawing.Image.FromFile(F7)
-                Using img = Image.FromStream(New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
+                Using fs As New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
                 End Using
             Else
@@ -168,8 +178,10 @@ Partial Public Class Form2
             Dim F7 As String = CurDir & "\picture\2_sc02.png"
             If System.IO.File.Exists(F7) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = System.Drawing.Image.FromFile(F7)
-                Using img = Image.FromStream(New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
+                Using fs As New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
                 End Using
             Else
@@ -196,8 +208,10 @@ Partial Public Class Form2
             Dim F7 As String = CurDir & "\picture\2_sc03.png"
             If System.IO.File.Exists(F7) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = System.Drawing.Image.FromFile(F7)
-                Using img = Image.FromStream(New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
+                Using fs As New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
                 End Using
             Else
@@ -221,8 +235,8 @@ Partial Public Class Form2
 
     End Sub
     Private Sub NumericUpDown_F1_doubleclick(sender As Object, e As EventArgs) Handles NumericUpDown_F1.DoubleClick
-        ' Same two-step rule as SC1. A fractional value here never matches after rounding.
-        If NumericUpDown_F1.Value = nvalue Then
+        ' Same two-step rule as SC1. A fractional value here is compared after rounding.
+        If CInt(NumericUpDown_F1.Value) = nvalue Then
             Form7.Hide()
             Form9.Hide()
             Form10.Hide()
@@ -233,8 +247,10 @@ Partial Public Class Form2
             Dim F7 As String = CurDir & "\picture\2_f01.png"
             If System.IO.File.Exists(F7) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = System.Drawing.Image.FromFile(F7)
-                Using img = Image.FromStream(New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
+                Using fs As New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
                 End Using
             Else
@@ -260,8 +276,10 @@ Partial Public Class Form2
         Dim F7 As String = CurDir & "\picture\2_f02.png"
         If System.IO.File.Exists(F7) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(F7)
-            Using img = Image.FromStream(New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -285,8 +303,10 @@ Partial Public Class Form2
         Dim F7 As String = CurDir & "\picture\2_f03.png"
         If System.IO.File.Exists(F7) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(F7)
-            Using img = Image.FromStream(New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -312,8 +332,10 @@ Partial Public Class Form2
             Dim F7 As String = CurDir & "\picture\2_sp01.png"
             If System.IO.File.Exists(F7) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = System.Drawing.Image.FromFile(F7)
-                Using img = Image.FromStream(New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
+                Using fs As New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
                 End Using
             Else
@@ -338,8 +360,10 @@ Partial Public Class Form2
         Dim F7 As String = CurDir & "\picture\2_sp02.png"
         If System.IO.File.Exists(F7) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(F7)
-            Using img = Image.FromStream(New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -363,8 +387,10 @@ Partial Public Class Form2
         Dim F7 As String = CurDir & "\picture\2_sp03.png"
         If System.IO.File.Exists(F7) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(F7)
-            Using img = Image.FromStream(New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
         Else
@@ -411,8 +437,10 @@ Partial Public Class Form2
             Dim F7 As String = CurDir & "\picture\2_g02.png"
             If System.IO.File.Exists(F7) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = System.Drawing.Image.FromFile(F7)
-                Using img = Image.FromStream(New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
+                Using fs As New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
                 End Using
             Else
@@ -439,8 +467,10 @@ Partial Public Class Form2
             Dim F7 As String = CurDir & "\picture\2_g03.png"
             If System.IO.File.Exists(F7) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = System.Drawing.Image.FromFile(F7)
-                Using img = Image.FromStream(New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
+                Using fs As New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
                 End Using
             Else
