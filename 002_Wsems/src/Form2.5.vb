@@ -18,8 +18,9 @@ Partial Public Class Form2
         Dim imgpicture = CurDir & "\picture\2_g06.png"
         If IO.File.Exists(imgpicture) = True Then                               'File exists?
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom                'Stretch the image to fit the pictureBox
+            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
             Form7.PictureBox1.Image = Image.FromFile(imgpicture)
-            Using img As Image = Image.FromStream(New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read))
+            Using fs As New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 ' The height keeps the picture's aspect ratio at the box's width. Example: box
                 ' width 300, image 600 x 400 gives height 200.
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)    'PictureBox1.Height
@@ -72,8 +73,10 @@ Partial Public Class Form2
         kfrm = 2
         If IO.File.Exists(imgpicture) = True Then                               'File exists?
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom                'Stretch the image to fit the pictureBox
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(imgpicture)
-            Using img As Image = Image.FromStream(New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)    'PictureBox1.Height
             End Using
         Else
@@ -103,8 +106,10 @@ Partial Public Class Form2
         kfrm = 2
         If IO.File.Exists(imgpicture) = True Then                               'File exists?
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom                'Stretch the image to fit the pictureBox
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(imgpicture)
-            Using img As Image = Image.FromStream(New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)    'PictureBox1.Height
             End Using
         Else
@@ -135,8 +140,10 @@ Partial Public Class Form2
         kfrm = 2
         If IO.File.Exists(imgpicture) = True Then                               'File exists?
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom                'Stretch the image to fit the pictureBox
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(imgpicture)
-            Using img As Image = Image.FromStream(New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)    'PictureBox1.Height
             End Using
         Else
@@ -164,8 +171,10 @@ Partial Public Class Form2
         kfrm = 2
         If IO.File.Exists(imgpicture) = True Then                               'File exists?
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom                'Stretch the image to fit the pictureBox
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(imgpicture)
-            Using img As Image = Image.FromStream(New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)    'PictureBox1.Height
             End Using
         Else
@@ -192,8 +201,10 @@ Partial Public Class Form2
         kfrm = 2
         If IO.File.Exists(imgpicture) = True Then                               'File exists?
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom                'Stretch the image to fit the pictureBox
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(imgpicture)
-            Using img As Image = Image.FromStream(New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)    'PictureBox1.Height
             End Using
         Else
@@ -220,8 +231,10 @@ Partial Public Class Form2
         kfrm = 2
         If IO.File.Exists(imgpicture) = True Then                               'File exists?
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom                'Stretch the image to fit the pictureBox
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(imgpicture)
-            Using img As Image = Image.FromStream(New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)    'PictureBox1.Height
             End Using
         Else
@@ -248,8 +261,10 @@ Partial Public Class Form2
         kfrm = 2
         If IO.File.Exists(imgpicture) = True Then                               'File exists?
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom                'Stretch the image to fit the pictureBox
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(imgpicture)
-            Using img As Image = Image.FromStream(New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)    'PictureBox1.Height
             End Using
         Else
@@ -403,8 +418,10 @@ Partial Public Class Form2
             Dim imgpicture As String = CurDir & "\picture\1_b00a.png"
             If IO.File.Exists(imgpicture) = True Then                           'File exists?
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom            'Stretch the image to fit the pictureBox
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = Image.FromFile(imgpicture)
-                Using img As Image = Image.FromStream(New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
+                Using fs As New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)    'PictureBox1.Height
                 End Using
             Else
