@@ -30,14 +30,14 @@ Partial Public Class Form2
                     If fs.GetFile(fn).Size <> 0 Then
                         ' FileShare.ReadWrite lets the file open even while another process holds
                         ' it open for writing.
-                        Dim fl As System.IO.FileStream =
+                        Using fl As System.IO.FileStream =
                     System.IO.File.Open(fn,
                     System.IO.FileMode.Open,
                     System.IO.FileAccess.Read,
                     System.IO.FileShare.ReadWrite)
                         Dim enc As System.Text.Encoding =
                     System.Text.Encoding.GetEncoding("shift_jis")
-                        Dim sr As System.IO.StreamReader =
+                        Using sr As System.IO.StreamReader =
                     New System.IO.StreamReader(fl, enc)
                         '最初の2行を捨てる
                         sr.ReadLine()
@@ -154,7 +154,8 @@ Partial Public Class Form2
                         sr.ReadLine()
                         sr.ReadLine()
                         ' Disposing the reader also closes the underlying FileStream fl.
-                        sr.Dispose()
+                        End Using
+                        End Using
                     End If
                 Else
                     ' Without a file only the list selections get defaults, and L7 defaults to its
@@ -241,6 +242,8 @@ Partial Public Class Form2
                 ' I3 depends on both I5 and I6, so it is disabled when either A1 or A2 is zero.
                 If Me.TextBox_I5.Enabled = False Or Me.TextBox_I6.Enabled = False Then
                     Me.TextBox_I3.Enabled = False
+                Else
+                    Me.TextBox_I3.Enabled = True
                 End If
                 ' 外観モデルファイルの指定
                 If Me.ListBox_G1.SelectedIndex = 0 Then
@@ -504,9 +507,11 @@ Partial Public Class Form2
             pos = Form9.Location
             Form10.Location = pos + New Size(New Point(395, 0))
             Form10.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form10.PictureBox1.Image
             Form10.PictureBox1.Image = Bitmap.FromFile(gpfn)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
 
-            Using bmp As Image = Drawing.Image.FromStream(New IO.FileStream(gpfn, IO.FileMode.Open, IO.FileAccess.Read))
+            Using gs As New IO.FileStream(gpfn, IO.FileMode.Open, IO.FileAccess.Read), bmp As Image = Drawing.Image.FromStream(gs)
                 ' The height keeps the image's aspect ratio at Form7.PictureBox1's width. For
                 ' example, a width of 380 and an 800x600 image give 380*600/800 = 285.
                 Form10.PictureBox1.Height = CInt((Form7.PictureBox1.Width * bmp.Height) / bmp.Width)
