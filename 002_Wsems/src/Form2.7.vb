@@ -28,10 +28,12 @@ Partial Public Class Form2
         Dim path As String = CurDir + "\picture\" + "2_e09a" + ".png"
         If File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim old As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(path)
+            If old IsNot Nothing Then old.Dispose()
             ' This second load only supplies the pixel size and is disposed once the height is
             ' set. The image shown is the one loaded by Image.FromFile above.
-            Using bmp As Image = Image.FromStream(New FileStream(path, FileMode.Open, FileAccess.Read))
+            Using fs As New FileStream(path, FileMode.Open, FileAccess.Read), bmp As Image = Image.FromStream(fs)
                 ' Keeps the picture's aspect ratio at the box's current width. For example, a
                 ' width of 280 and an 800 x 600 image give 280 * 600 / 800 = 210. The division is
                 ' floating point and CInt rounds the result.
@@ -75,8 +77,10 @@ Partial Public Class Form2
         Dim path As String = CurDir + "\picture\" + "2_e09b" + ".png"
         If File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim old As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(path)
-            Using bmp As Image = Image.FromStream(New FileStream(path, FileMode.Open, FileAccess.Read))
+            If old IsNot Nothing Then old.Dispose()
+            Using fs As New FileStream(path, FileMode.Open, FileAccess.Read), bmp As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * bmp.Height / bmp.Width)
             End Using
         Else
@@ -122,8 +126,10 @@ Partial Public Class Form2
             kfrm = 2
             If File.Exists(path) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                Dim old As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = Image.FromFile(path)
-                Using bmp As Image = Image.FromStream(New FileStream(path, FileMode.Open, FileAccess.Read))
+                If old IsNot Nothing Then old.Dispose()
+                Using fs As New FileStream(path, FileMode.Open, FileAccess.Read), bmp As Image = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * bmp.Height / bmp.Width)
                 End Using
             Else
@@ -188,8 +194,10 @@ Partial Public Class Form2
             path = CurDir + "\picture\" + "2_i11" + ".png"
             If File.Exists(path) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                Dim old As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = Image.FromFile(path)
-                Using bmp As Image = Image.FromStream(New FileStream(path, FileMode.Open, FileAccess.Read))
+                If old IsNot Nothing Then old.Dispose()
+                Using fs As New FileStream(path, FileMode.Open, FileAccess.Read), bmp As Image = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * bmp.Height / bmp.Width)
                 End Using
             Else
@@ -223,8 +231,10 @@ Partial Public Class Form2
             path = CurDir + "\picture\" + "2_i12" + ".png"
             If File.Exists(path) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                Dim old As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = Image.FromFile(path)
-                Using bmp As Image = Image.FromStream(New FileStream(path, FileMode.Open, FileAccess.Read))
+                If old IsNot Nothing Then old.Dispose()
+                Using fs As New FileStream(path, FileMode.Open, FileAccess.Read), bmp As Image = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * bmp.Height / bmp.Width)
                 End Using
             Else
@@ -489,8 +499,10 @@ Partial Public Class Form2
         Dim path As String = CurDir + "\picture\" + "2_e09a" + ".png"
         If File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim old As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(path)
-            Using bmp As Image = Image.FromStream(New FileStream(path, FileMode.Open, FileAccess.Read))
+            If old IsNot Nothing Then old.Dispose()
+            Using fs As New FileStream(path, FileMode.Open, FileAccess.Read), bmp As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * bmp.Height / bmp.Width)
             End Using
         Else
@@ -521,8 +533,10 @@ Partial Public Class Form2
         Dim path As String = CurDir + "\picture\" + "2_e09b" + ".png"
         If File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim old As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(path)
-            Using bmp As Image = Image.FromStream(New FileStream(path, FileMode.Open, FileAccess.Read))
+            If old IsNot Nothing Then old.Dispose()
+            Using fs As New FileStream(path, FileMode.Open, FileAccess.Read), bmp As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * bmp.Height / bmp.Width)
             End Using
         Else
