@@ -47,10 +47,9 @@ Partial Public Class Form2
         Form7.Hide()
         Form9.Hide()
         Form10.Hide()
-        ' From here on a failing statement is skipped and the next one runs. A field that does not
-        ' convert leaves its string as it was: Nothing for a fresh variable, or the previous
-        ' column's value for a reused one.
-        On Error Resume Next
+        ' From here on a failing statement stops the save and its error message is shown. The file
+        ' is opened only once every value has converted, so nothing is written before that.
+        On Error GoTo SaveError
         Dim x As DialogResult
         With SaveFileDialog1
             ' The dialog title language follows Form1's RadioButton_E.
@@ -72,10 +71,6 @@ Partial Public Class Form2
             strpath = SaveFileDialog1.FileName
             Dim strname As String
             strname = System.IO.Path.GetFileName(strpath)
-            ' False means an existing file is overwritten, not appended to. The text is encoded as
-            ' Shift-JIS.
-            Dim sw As New System.IO.StreamWriter(strpath, False,
-        System.Text.Encoding.GetEncoding("shift_jis"))
             '書き込む
             Dim s1 As String = "** wsf.dat"
             Dim s As String = s1
@@ -124,14 +119,23 @@ Partial Public Class Form2
             Dim s21 As String = "*     kpls        tw(um)  kdip       kdr(0-2)  dnt(um)   nd1       nd2"
             s = s & vbNewLine & s21
             sa = CStr(ListBox_L1.SelectedIndex)
+            If sa = "-1" Then
+                sa = "0"
+            End If
             Dim sal As String = CInt(sa).ToString("0").Trim
             sa = CStr(TextBox_L2.Text)
             ' "##0.0###" always keeps at least one decimal and at most four: 2 gives "2.0",
             ' 1.234567 gives "1.2346".
             Dim sam As String = CSng(sa).ToString("##0.0###").Trim
             sa = CStr(ListBox_L3.SelectedIndex)
+            If sa = "-1" Then
+                sa = "0"
+            End If
             Dim san As String = CInt(sa).ToString("0").Trim
             sa = CStr(ListBox_L4.SelectedIndex)
+            If sa = "-1" Then
+                sa = "0"
+            End If
             Dim sao As String = CInt(sa).ToString("0").Trim
             sa = CStr(TextBox_L5.Text)
             Dim sap As String = CSng(sa).ToString("###0.0##").Trim
@@ -247,10 +251,17 @@ Partial Public Class Form2
             sa = sb1.PadLeft(10) + sc1.PadLeft(10) + sd1.PadLeft(10) + se1.PadLeft(10)
             s = s & vbNewLine & sa
             s = s & vbNewLine & sa0
+            ' False means an existing file is overwritten, not appended to. The text is encoded as
+            ' Shift-JIS.
+            Dim sw As New System.IO.StreamWriter(strpath, False,
+        System.Text.Encoding.GetEncoding("shift_jis"))
             ' The whole file goes out in one WriteLine call, which adds one trailing newline.
             sw.WriteLine(s)
             sw.Close()
         End If
+        Exit Sub
+SaveError:
+        MessageBox.Show(Err.Description, "Caution", MessageBoxButtons.OK)
     End Sub
 
     Private Sub Form2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
