@@ -17,8 +17,10 @@ Partial Public Class Form3
         pic = CurDir & "\picture\3_g03.png"
         If System.IO.File.Exists(pic) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(pic)
-            Using img As Image = Image.FromStream(New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 ' Keeps the picture's aspect ratio at the box's width. A 400x300 image in a 260 px
                 ' wide box gives height 195.
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
@@ -52,8 +54,10 @@ Partial Public Class Form3
         pic = CurDir
         If System.IO.File.Exists(pic) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(pic)
-            Using img As Image = Image.FromStream(New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -77,8 +81,10 @@ Partial Public Class Form3
         pic = CurDir & "\picture\3_i02.png"
         If System.IO.File.Exists(pic) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(pic)
-            Using img As Image = Image.FromStream(New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -102,8 +108,10 @@ Partial Public Class Form3
         pic = CurDir & "\picture\3_i03.png"
         If System.IO.File.Exists(pic) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(pic)
-            Using img As Image = Image.FromStream(New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -127,8 +135,10 @@ Partial Public Class Form3
         pic = CurDir & "\picture\3_i04.png"
         If System.IO.File.Exists(pic) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(pic)
-            Using img As Image = Image.FromStream(New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -152,8 +162,10 @@ Partial Public Class Form3
         pic = CurDir & "\picture\3_i06.png"
         If System.IO.File.Exists(pic) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(pic)
-            Using img As Image = Image.FromStream(New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -177,8 +189,10 @@ Partial Public Class Form3
         pic = CurDir & "\picture\3_i07.png"
         If System.IO.File.Exists(pic) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(pic)
-            Using img As Image = Image.FromStream(New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -202,8 +216,10 @@ Partial Public Class Form3
         pic = CurDir & "\picture\3_i08.png"
         If System.IO.File.Exists(pic) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(pic)
-            Using img As Image = Image.FromStream(New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -238,8 +254,10 @@ Partial Public Class Form3
         kfrm = 3
         If System.IO.File.Exists(pic) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(pic)
-            Using img As Image = Image.FromStream(New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -262,8 +280,10 @@ Partial Public Class Form3
         pic = CurDir & "\picture\2_01.png"
         If System.IO.File.Exists(pic) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(pic)
-            Using img As Image = Image.FromStream(New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -380,8 +400,10 @@ Partial Public Class Form3
             pic = CurDir & "\picture\1_b01a.png"
             If System.IO.File.Exists(pic) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = Image.FromFile(pic)
-                Using img As Image = Image.FromStream(New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
+                Using fs As New System.IO.FileStream(pic, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
                 End Using
             Else
