@@ -23,7 +23,7 @@ Partial Public Class Form3
                         ' has it open for writing.
                         Dim FS As New System.IO.FileStream(filepath, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
                         Dim Encode As System.Text.Encoding = System.Text.Encoding.GetEncoding("shift_jis")
-                        Dim SR As New System.IO.StreamReader(FS, Encode)
+                        Using SR As New System.IO.StreamReader(FS, Encode)
                         SR.ReadLine()
                         SR.ReadLine()
                         buf = SR.ReadLine()
@@ -64,6 +64,7 @@ Partial Public Class Form3
                             TextBox_I5a.Text = "1.0"
                         Else
                             CheckBox1.Checked = False
+                            TextBox_I5.Text = buf.Substring(0, 10).Trim
                             TextBox_I5a.Text = (2 * Single.Parse(TextBox_I5.Text) * Single.Parse(Form1.TextBox_A1.Text)).ToString("#0.00")
                         End If
                         If Single.Parse(TextBox_I6.Text) = 1 Then
@@ -71,11 +72,12 @@ Partial Public Class Form3
                             TextBox_I6a.Text = "1.0"
                         Else
                             CheckBox2.Checked = False
+                            TextBox_I6.Text = buf.Substring(10, 10).Trim
                             TextBox_I6a.Text = (2 * Single.Parse(TextBox_I6.Text) * Single.Parse(Form1.TextBox_A2.Text)).ToString("#0.00")
                         End If
                         SR.ReadLine()
                         SR.ReadLine()
-                        SR.Dispose()
+                        End Using
                     End If
                 Else
                     ListBox_G4.SelectedIndex = 0
@@ -248,8 +250,10 @@ Partial Public Class Form3
             Form10.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
             ' Image.FromFile keeps the file open for as long as the image is shown. The second
             ' load below is used only to read the picture's size.
+            Dim oldImg As Image = Form10.PictureBox1.Image
             Form10.PictureBox1.Image = Image.FromFile(png)
-            Using img As Image = Image.FromStream(New FileStream(png, FileMode.Open, FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using pngStream As New FileStream(png, FileMode.Open, FileAccess.Read), img As Image = Image.FromStream(pngStream)
                 Form10.PictureBox1.Height = (Form7.PictureBox1.Width * img.Height) / img.Width
             End Using
             Form10.Height = Form10.PictureBox1.Height + 50
@@ -331,8 +335,10 @@ Partial Public Class Form3
             kfrm = 3
             If System.IO.File.Exists(png) = True Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = Image.FromFile(png)
-                Using img As Image = Image.FromStream(New FileStream(png, FileMode.Open, FileAccess.Read))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
+                Using pngStream As New FileStream(png, FileMode.Open, FileAccess.Read), img As Image = Image.FromStream(pngStream)
                     ' The height keeps the picture's aspect ratio at the box's width. For example,
                     ' width 400 and an 800x600 image give 300.
                     Form7.PictureBox1.Height = (Form7.PictureBox1.Width * img.Height) / img.Width
@@ -354,11 +360,15 @@ Partial Public Class Form3
         If Single.Parse(Form1.TextBox_A1.Text) = 0 Then Exit Sub
         ' This is the inverse of the load formula: I5 = I5a / 2 / A1. For example, 2.00 / 2 / 4
         ' gives "0.250".
-        TextBox_I5.Text = (Single.Parse(TextBox_I5a.Text) / 2 / Single.Parse(Form1.TextBox_A1.Text)).ToString("#0.000")
+        Dim i5a As Single
+        If Not Single.TryParse(TextBox_I5a.Text, i5a) Then Exit Sub
+        TextBox_I5.Text = (i5a / 2 / Single.Parse(Form1.TextBox_A1.Text)).ToString("#0.000")
     End Sub
     Private Sub TextBox_I6a_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBox_I6a.KeyUp
         If Single.Parse(Form1.TextBox_A2.Text) = 0 Then Exit Sub
-        TextBox_I6.Text = (Single.Parse(TextBox_I6a.Text) / 2 / Single.Parse(Form1.TextBox_A2.Text)).ToString("#0.000")
+        Dim i6a As Single
+        If Not Single.TryParse(TextBox_I6a.Text, i6a) Then Exit Sub
+        TextBox_I6.Text = (i6a / 2 / Single.Parse(Form1.TextBox_A2.Text)).ToString("#0.000")
     End Sub
     ''' <summary>
     ''' Checked forces I5 to "1.0" and locks I5a and I7. Unchecked recomputes I5 from I5a, unless A1
@@ -403,8 +413,10 @@ Partial Public Class Form3
         png = CurDir & "\picture\3_i05.png"
         If System.IO.File.Exists(png) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(png)
-            Using img As Image = Image.FromStream(New FileStream(png, FileMode.Open, FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using pngStream As New FileStream(png, FileMode.Open, FileAccess.Read), img As Image = Image.FromStream(pngStream)
                 Form7.PictureBox1.Height = (Form7.PictureBox1.Width * img.Height) / img.Width
             End Using
         Else
@@ -468,8 +480,10 @@ Partial Public Class Form3
         png = CurDir & "\picture\3_i06.png"
         If System.IO.File.Exists(png) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(png)
-            Using img As Image = Image.FromStream(New FileStream(png, FileMode.Open, FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using pngStream As New FileStream(png, FileMode.Open, FileAccess.Read), img As Image = Image.FromStream(pngStream)
                 Form7.PictureBox1.Height = (Form7.PictureBox1.Width * img.Height) / img.Width
             End Using
         Else
