@@ -28,10 +28,11 @@ Partial Public Class Form3
         Dim SizeP As Double = 0
         If System.IO.File.Exists(strFilePath) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
             Form7.PictureBox1.Image = Drawing.Image.FromFile(strFilePath)
             ' Loads the picture a second time only to read its pixel size; the Using block
             ' disposes that copy.
-            Using im As Drawing.Image = Drawing.Image.FromStream(New System.IO.FileStream(strFilePath, System.IO.FileMode.Open, System.IO.FileAccess.Read))
+            Using fs As New System.IO.FileStream(strFilePath, System.IO.FileMode.Open, System.IO.FileAccess.Read), im As Drawing.Image = Drawing.Image.FromStream(fs)
                 ' Keeps the picture's aspect ratio at the box's current width: a 260-wide box and
                 ' a 400x300 image give 260 * 300 / 400 = 195.
                 SizeP = Form7.PictureBox1.Width * im.Height / im.Width
@@ -66,8 +67,10 @@ Partial Public Class Form3
         Dim SizeP As Double = 0
         If System.IO.File.Exists(strFilePath) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Drawing.Image.FromFile(strFilePath)
-            Using im As Drawing.Image = Drawing.Image.FromStream(New System.IO.FileStream(strFilePath, System.IO.FileMode.Open, System.IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(strFilePath, System.IO.FileMode.Open, System.IO.FileAccess.Read), im As Drawing.Image = Drawing.Image.FromStream(fs)
                 SizeP = Form7.PictureBox1.Width * im.Height / im.Width
                 Form7.PictureBox1.Height = CInt(SizeP)
             End Using
@@ -169,8 +172,10 @@ Partial Public Class Form3
         kfrm = 3
         If System.IO.File.Exists(strFilePath) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Drawing.Image.FromFile(strFilePath)
-            Using im As Drawing.Image = Drawing.Image.FromStream(New System.IO.FileStream(strFilePath, System.IO.FileMode.Open, System.IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New System.IO.FileStream(strFilePath, System.IO.FileMode.Open, System.IO.FileAccess.Read), im As Drawing.Image = Drawing.Image.FromStream(fs)
                 SizeP = Form7.PictureBox1.Width * im.Height / im.Width
                 Form7.PictureBox1.Height = CInt(SizeP)
             End Using
