@@ -26,10 +26,9 @@ Partial Public Class Form3
         Form9.Hide()
         Form10.Hide()
 
-        ' With On Error Resume Next, a field that CSng or CInt cannot convert leaves its s
-        ' variable holding the value from the previous column. A file that cannot be opened lets
-        ' the rest run without writing anything.
-        On Error Resume Next
+        ' A field that CSng or CInt cannot convert, or a file that cannot be opened, stops the
+        ' save and shows the error message. The file is opened only after every value converted.
+        On Error GoTo SaveError
 
         Dim r1 As Object = CreateObject("Scripting.FileSystemObject")
         Dim r2 As DialogResult
@@ -64,9 +63,6 @@ Partial Public Class Form3
             fjr = System.IO.Path.GetFileName(fn)
 
             wfn = fn
-
-            ' False overwrites an existing file, and the text is written in Shift_JIS.
-            Dim sr As New System.IO.StreamWriter(wfn, False, System.Text.Encoding.GetEncoding("shift_jis"))
 
             ' Lines starting with "*" are column headings. Each data row under one has its fields
             ' right-aligned in 10-character columns.
@@ -162,10 +158,16 @@ Partial Public Class Form3
             sn = sn & vbCrLf & stt
             ' sa0 is appended after the source row as the last block.
             sn = sn & vbCrLf & sa0
+            ' False overwrites an existing file, and the text is written in Shift_JIS.
+            Dim sr As New System.IO.StreamWriter(wfn, False, System.Text.Encoding.GetEncoding("shift_jis"))
             ' WriteLine adds one more CRLF after the last line.
             sr.WriteLine(sn)
             sr.Close()
         End If
+        Exit Sub
+
+SaveError:
+        MessageBox.Show(Err.Description, "Caution", MessageBoxButtons.OK)
 
     End Sub
 
