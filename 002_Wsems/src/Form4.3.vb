@@ -24,11 +24,13 @@ Partial Public Class Form4
         ' to the text alone.
         If System.IO.File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Bitmap.FromFile(path)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             ' The picture box keeps its width and takes a height that matches the image's aspect
             ' ratio. A width of 400 with an 800 x 600 image gives 300. CInt rounds the quotient,
             ' so 83.25 becomes 83.
-            Using img As Image = Bitmap.FromStream(New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read))
+            Using fs As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Bitmap.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -73,8 +75,10 @@ Partial Public Class Form4
             path = CurDir + "\picture\4_g04.png"
             If System.IO.File.Exists(path) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = System.Drawing.Bitmap.FromFile(path)
-                Using img As Image = Bitmap.FromStream(New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
+                Using fs As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Bitmap.FromStream(fs)
                     Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
                 End Using
             Else
@@ -109,8 +113,10 @@ Partial Public Class Form4
             path = CurDir + "\picture\4_g05.png"
             If System.IO.File.Exists(path) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = System.Drawing.Bitmap.FromFile(path)
-                Using img As Image = Bitmap.FromStream(New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read))
+                If oldImg IsNot Nothing Then oldImg.Dispose()
+                Using fs As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Bitmap.FromStream(fs)
                     Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
                 End Using
             Else
@@ -142,8 +148,10 @@ Partial Public Class Form4
         path = CurDir
         If System.IO.File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Bitmap.FromFile(path)
-            Using img As Image = Bitmap.FromStream(New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Bitmap.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -172,8 +180,10 @@ Partial Public Class Form4
         path = CurDir + "\picture\4_i02.png"
         If System.IO.File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Bitmap.FromFile(path)
-            Using img As Image = Bitmap.FromStream(New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Bitmap.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -202,8 +212,10 @@ Partial Public Class Form4
         path = CurDir + "\picture\4_i03.png"
         If System.IO.File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Bitmap.FromFile(path)
-            Using img As Image = Bitmap.FromStream(New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Bitmap.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -237,8 +249,10 @@ Partial Public Class Form4
         path = CurDir + "\picture\4_i05.png"
         If System.IO.File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Bitmap.FromFile(path)
-            Using img As Image = Bitmap.FromStream(New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Bitmap.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -267,8 +281,10 @@ Partial Public Class Form4
         path = CurDir + "\picture\4_i06.png"
         If System.IO.File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Bitmap.FromFile(path)
-            Using img As Image = Bitmap.FromStream(New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Bitmap.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -297,8 +313,10 @@ Partial Public Class Form4
         path = CurDir + "\picture\4_i07.png"
         If System.IO.File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Bitmap.FromFile(path)
-            Using img As Image = Bitmap.FromStream(New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Bitmap.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -327,8 +345,10 @@ Partial Public Class Form4
         path = CurDir + "\picture\4_i08.png"
         If System.IO.File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Bitmap.FromFile(path)
-            Using img As Image = Bitmap.FromStream(New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Bitmap.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -357,8 +377,10 @@ Partial Public Class Form4
         path = CurDir + "\picture\4_i09.png"
         If System.IO.File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Bitmap.FromFile(path)
-            Using img As Image = Bitmap.FromStream(New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Bitmap.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -387,8 +409,10 @@ Partial Public Class Form4
         path = CurDir + "\picture\4_i10.png"
         If System.IO.File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Bitmap.FromFile(path)
-            Using img As Image = Bitmap.FromStream(New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Bitmap.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -417,8 +441,10 @@ Partial Public Class Form4
         path = CurDir + "\picture\4_i11.png"
         If System.IO.File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Bitmap.FromFile(path)
-            Using img As Image = Bitmap.FromStream(New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Bitmap.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -466,8 +492,10 @@ Partial Public Class Form4
         kfrm = 4
         If System.IO.File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Bitmap.FromFile(path)
-            Using img As Image = Bitmap.FromStream(New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Bitmap.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
@@ -512,8 +540,10 @@ Partial Public Class Form4
         kfrm = 4
         If System.IO.File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Bitmap.FromFile(path)
-            Using img As Image = Bitmap.FromStream(New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Bitmap.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else
