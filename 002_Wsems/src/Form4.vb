@@ -68,12 +68,13 @@ Partial Public Class Form4
         Form9.Hide()
         Form10.Hide()
 
-        ' From here on any runtime error is passed over and the next statement runs, so nothing
-        ' below reports a failure to the user.
+        ' An error while creating the file system object is passed over; any later error shows
+        ' a message to the user and stops the save.
         On Error Resume Next
         Dim fs
 
         fs = CreateObject("Scripting.FileSystemObject")
+        On Error GoTo Save_Error
 
         With SaveFileDialog1
             If Form1.RadioButton_E.Checked = True Then
@@ -97,11 +98,6 @@ Partial Public Class Form4
             'ファイルを保存する
             Dim filename As String = SaveFileDialog1.FileName                                '保存先のパス
             Dim f1 As String = System.IO.Path.GetFileName(filename)
-
-            ' False overwrites an existing file instead of appending, and the text is encoded as
-            ' Shift_JIS.
-            Dim myStreamWriter As System.IO.StreamWriter = _
-               New System.IO.StreamWriter(filename, False, System.Text.Encoding.GetEncoding("shift_jis"))
 
             Dim str01, s01, s02, s03, s04, s05, s06, s07, s08, s09, s10 As String
             Dim ss01 As String
@@ -208,10 +204,19 @@ Partial Public Class Form4
             ' The value of sa0 becomes the last part of the file, after the source line. Sa_0 is
             ' called before the dialog opens.
             ss01 = ss01 & vbCrLf & sa0
+
+            ' False overwrites an existing file instead of appending, and the text is encoded as
+            ' Shift_JIS.
+            Dim myStreamWriter As System.IO.StreamWriter = _
+               New System.IO.StreamWriter(filename, False, System.Text.Encoding.GetEncoding("shift_jis"))
+
             ' WriteLine adds a line break after the final line.
             myStreamWriter.WriteLine(ss01)
             myStreamWriter.Close()
         End If
+        Exit Sub
+Save_Error:
+        MessageBox.Show(Err.Description, "Caution", MessageBoxButtons.OK)
     End Sub
     Private Sub Form4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ToolTip1.AutoPopDelay = 5000
