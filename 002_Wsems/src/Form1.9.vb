@@ -1094,6 +1094,7 @@ Partial Public Class Form1
             msg5_c01 = "The edited result of nk.dat is saved to the current folder."
             msg5_c02 = "Input the material name."
             msg5_c03 = "The same material name already exists. Change the name."
+            msg5_c04 = "The material name must be 8 characters or fewer."
             msg6_c01 = "The edited result of sub.dat is saved to the current folder."
             msg6_c02 = "This is not points data."
             msg6_c03 = "The data is undesignated."

@@ -70,6 +70,10 @@ Public Class Form5
             MessageBox.Show(msg5_c02, "Caution", MessageBoxButtons.OK)
             Exit Sub
         End If
+        If TextBox_name.Lines(0).Trim().Length > 8 Then
+            MessageBox.Show(msg5_c04, "Caution", MessageBoxButtons.OK)
+            Exit Sub
+        End If
         Dim i, n_name, c_start, m As Integer
         Dim s1, mname As String
         If ListBox1.Items.Count > 0 Then
@@ -91,14 +95,16 @@ Public Class Form5
         Dim lineReader1 As New StringReader(TextBox_name.Text)
         mname = lineReader1.ReadLine()
         mname = mname.Trim()
-        ' The count assumes the pasted text ends with a line break, so Lines has an empty last
-        ' element. For example, 3 rows plus a final newline give Lines.Length 4 and a count of 3.
+        ' A first count is taken from Lines here, and the header is rewritten below with the
+        ' number of non-blank rows actually added.
         m = TextBox_nk.Lines.Length - 1
         Dim cline = m.ToString("####0")
         Dim addline = "**" + mname.PadLeft(8) + cline.PadLeft(10)
         Dim sp() As String
         Dim mat As String
         ListBox_nk.Items.Insert(ListBox_nk.Items.Count, addline)
+        Dim hdr As Integer = ListBox_nk.Items.Count - 1
+        m = 0
 
         Dim lineReader As New StringReader(TextBox_nk.Text)
 
@@ -116,8 +122,12 @@ Public Class Form5
                     addline += mat.PadLeft(10)
                 End If
             Next
-            ListBox_nk.Items.Insert(ListBox_nk.Items.Count, addline)
+            If addline <> "" Then
+                ListBox_nk.Items.Insert(ListBox_nk.Items.Count, addline)
+                m += 1
+            End If
         Loop
+        ListBox_nk.Items(hdr) = "**" + mname.PadLeft(8) + m.ToString("####0").PadLeft(10)
 
         TextBox_nk.Text = ""
 
@@ -165,6 +175,7 @@ Public Class Form5
             Dim fname As String = Path.GetFileName(fpathname)
             Dim s1 As String
 
+            Err.Clear()
             Dim sw As New StreamWriter(fpathname, False, Encoding.GetEncoding("shift_jis"))
 
             Dim i As Integer
@@ -173,6 +184,10 @@ Public Class Form5
                 sw.WriteLine(s1)
             Next i
             sw.Close()
+            If Err.Number <> 0 Then
+                MessageBox.Show(Err.Description, "Caution", MessageBoxButtons.OK)
+                Exit Sub
+            End If
             ' knk marks unsaved changes. It is cleared only when saving to nk.dat in the current
             ' directory, which is the file Return writes, and the path comparison is exact text.
             If fpathname = CurDir + "\nk.dat" Then knk = 0

@@ -62,7 +62,7 @@ Module Module1
     Public msg4_t04, msg4_t05, msg4_t06, msg4_t07, msg4_t08, msg4_t09, msg4_t10, msg4_t11, msg4_t12, msg4_t13 As String
     Public msg4_t14, msg4_t15 As String
     Public msg5_01, msg5_02, msg5_03, msg5_04, msg5_05, msg5_06, msg5_07, msg5_08, msg5_09, msg5_10 As String
-    Public msg5_11, msg5_c01, msg5_c02, msg5_c03 As String
+    Public msg5_11, msg5_c01, msg5_c02, msg5_c03, msg5_c04 As String
     Public msg6_01, msg6_02, msg6_03, msg6_04, msg6_05, msg6_06, msg6_07, msg6_08, msg6_09, msg6_10 As String
     Public msg6_11, msg6_12, msg6_13, msg6_14, msg6_15, msg6_16, msg6_c01, msg6_c02, msg6_c03, msg6_c04 As String
     Public msg6_c05, msg6_s01, msg6_s02 As String
