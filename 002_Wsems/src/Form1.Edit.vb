@@ -175,7 +175,7 @@ Partial Public Class Form1
         Form7.Hide()
         Form9.Hide()
         Form10.Hide()
-        If HScrolledListBox_M.Items.Count <= 0 Or
+        If HScrolledListBox_M.Items.Count <= 0 Or HScrolledListBox_M.SelectedIndex < 0 Or
         HScrolledListBox_M.SelectedIndex = HScrolledListBox_M.Items.Count - 1 Then Exit Sub
         M_move(HScrolledListBox_M.SelectedIndex)
     End Sub
