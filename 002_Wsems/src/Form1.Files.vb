@@ -184,7 +184,7 @@ Partial Public Class Form1
         Cursor.Current = Cursors.WaitCursor
         Str_write(CurDir + "\wsems.dat")
 
-        exeProcess = Shell(CurDir + "\ems.exe", AppWinStyle.MinimizedFocus)
+        exeProcess = Shell("""" + CurDir + "\ems.exe""", AppWinStyle.MinimizedFocus)
         ProcHdl = OpenProcess(PROCESS_QUERY_INFORMATION, True, exeProcess)
         Dim Proc As Process = Process.GetProcessById(CType(exeProcess, Integer))
         Do
@@ -214,7 +214,7 @@ Partial Public Class Form1
         For Each v As String In {"10", "5", "2", "1", "0.5", "0.2", "0.1", "0.05", "0.02"}
             If mem >= Val(v) Then stp = v : Exit For
         Next
-        Shell(CurDir + "\wscnt.exe " + md + " " + stp + " " + CStr(kuse), AppWinStyle.NormalFocus)
+        Shell("""" + CurDir + "\wscnt.exe"" " + md + " " + stp + " " + CStr(kuse), AppWinStyle.NormalFocus)
         Button_draw.BackColor = SystemColors.Control
         Cursor.Current = Cursors.Default
     End Sub

@@ -245,7 +245,7 @@ Partial Public Class Form6
             File.WriteAllText(CurDir + "\afm.dat", sSrc, enc1)
 
             Dim exeProcess As Long
-            exeProcess = Microsoft.VisualBasic.Shell(CurDir + "\afm.exe", AppWinStyle.NormalFocus)
+            exeProcess = Microsoft.VisualBasic.Shell("""" + CurDir + "\afm.exe""", AppWinStyle.NormalFocus)
 
             Const PROCESS_QUERY_INFORMATION = &H400
             Dim ProcHdl, ExitCode As Long
@@ -881,7 +881,7 @@ Partial Public Class Form6
         swems.Close()
 
         ' 既存プロセスの起動
-        exeProcess = Microsoft.VisualBasic.Shell(CurDir + "\ems.exe", AppWinStyle.MinimizedFocus)
+        exeProcess = Microsoft.VisualBasic.Shell("""" + CurDir + "\ems.exe""", AppWinStyle.MinimizedFocus)
 
         ' プロセスの終了待ちを行う
         Const PROCESS_QUERY_INFORMATION = &H400
@@ -930,7 +930,7 @@ Partial Public Class Form6
 
         ' wscnt.exe is started without waiting. The full sub.dat is written back straight after
         ' this.
-        exeProcess = Microsoft.VisualBasic.Shell(CurDir + "\wscnt.exe sub 0 " + clm7 + " " + CStr(kuse), AppWinStyle.NormalFocus)
+        exeProcess = Microsoft.VisualBasic.Shell("""" + CurDir + "\wscnt.exe"" sub 0 " + clm7 + " " + CStr(kuse), AppWinStyle.NormalFocus)
 
         Dim swRestore = New System.IO.StreamWriter(fn, False, System.Text.Encoding.GetEncoding("shift_jis"))
         swRestore.Write(clm6)

@@ -87,7 +87,7 @@ Public Class Form8
             End If
         Catch ex As ArgumentException                                          'already ended
         End Try
-        pid = Shell(CurDir() & "\wsbch.exe " & sfld & " " & Join(ListBox_name.Items.Cast(Of String).ToArray(), " "), AppWinStyle.NormalFocus)
+        pid = Shell("""" & CurDir() & "\wsbch.exe"" """ & sfld & """ " & Join(ListBox_name.Items.Cast(Of String).ToArray(), " "), AppWinStyle.NormalFocus)
     End Sub
 
     Private Sub Button_Return_Click(sender As Object, e As EventArgs) Handles Button_Return.Click

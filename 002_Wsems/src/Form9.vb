@@ -18,7 +18,7 @@ Public Class Form9
 
     ' Draws the file in wscnt, started with the file's name as its mode (i_xy, a_xz, i_far, ...).
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        Shell(CurDir() & "\wscnt.exe " & System.IO.Path.GetFileNameWithoutExtension(Fname()) & " 0 0 " & CStr(kuse), AppWinStyle.NormalFocus)
+        Shell("""" & CurDir() & "\wscnt.exe"" " & System.IO.Path.GetFileNameWithoutExtension(Fname()) & " 0 0 " & CStr(kuse), AppWinStyle.NormalFocus)
     End Sub
 
     ' Under Mono a hidden control anchored to the bottom stays where it was when the height changes:
