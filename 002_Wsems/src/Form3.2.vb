@@ -240,9 +240,9 @@ Partial Public Class Form3
             ' The solver arguments are, in order: the plane name, the step for that plane's axis,
             ' and kuse.
             If RadioButton_xz.Checked = True Then
-                cmd3 = CurDir & "\wsr.exe" & " " & "wsr_xz" & " " & str1 & " " & kuse
+                cmd3 = """" & CurDir & "\wsr.exe""" & " " & "wsr_xz" & " " & str1 & " " & kuse
             Else
-                cmd3 = CurDir & "\wsr.exe" & " " & "wsr_yz" & " " & str2 & " " & kuse
+                cmd3 = """" & CurDir & "\wsr.exe""" & " " & "wsr_yz" & " " & str2 & " " & kuse
             End If
 
             ' With Wait set to False, Shell returns at once and gives the process ID. The polling
@@ -257,6 +257,7 @@ Partial Public Class Form3
             ' The handle is opened only to read the exit code, and it is closed after the loop.
             pid = OpenProcess(PROCESS_QUERY_INFORMATION, True, st)
             Dim p As System.Diagnostics.Process = System.Diagnostics.Process.GetProcessById(st)
+            Run.Enabled = False
 
             ' Poll instead of blocking so the form keeps repainting and the elapsed time updates.
             ' The loop ends when the exit code is no longer STILL_ACTIVE, or when Process.Refresh
@@ -278,6 +279,7 @@ Partial Public Class Form3
             Loop While exitcode = STILL_ACTIVE
 
             CloseHandle(pid)
+            Run.Enabled = True
 
 
             Call Wsems_pth()

@@ -218,9 +218,9 @@ Partial Public Class Form4
 
         Dim pro1 As Process
         If RadioButton_xz.Checked = True Then
-            c = CurDir + "\" + "wsb.exe" + " " + "wsb_xz" + " " + r1 + " " + CStr(kuse)
+            c = """" + CurDir + "\" + "wsb.exe""" + " " + "wsb_xz" + " " + r1 + " " + CStr(kuse)
         Else
-            c = CurDir + "\" + "wsb.exe" + " " + "wsb_yz" + " " + r2 + " " + CStr(kuse)
+            c = """" + CurDir + "\" + "wsb.exe""" + " " + "wsb_yz" + " " + r2 + " " + CStr(kuse)
         End If
         ows = 1
         ' Shell starts wsb.exe without waiting and returns its process ID. The window style value
@@ -233,6 +233,7 @@ Partial Public Class Form4
         hndl = OpenProcess(PROCESS_QUERY_INFORMATION, True, CUInt(ct))
 
         pro1 = System.Diagnostics.Process.GetProcessById(CInt(ct))
+        Run.Enabled = False
 
         ' This polls until the solver's exit code is no longer STILL_ACTIVE or the process can no
         ' longer be refreshed. DoEvents keeps the window painting and lets the elapsed seconds
@@ -253,6 +254,7 @@ Partial Public Class Form4
             Form1.TextBox1.Text = Format(CDbl(diffTime.TotalSeconds), "###0") + " s"
         Loop
         yn = CloseHandle(CType(hndl, IntPtr))
+        Run.Enabled = True
 
         Call Wsems_pth()
 
