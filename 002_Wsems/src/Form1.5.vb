@@ -26,11 +26,13 @@ Partial Public Class Form1
         caption01_file = CurDir() & "\picture\1_l05.png"
         If File.Exists(caption01_file) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(caption01_file)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
 
             ' The picture is read a second time only for its size. Height keeps the aspect ratio
             ' at the box width, so a width of 500 with an 800 x 600 image gives 375.
-            Using img As Image = Image.FromStream(New IO.FileStream(caption01_file, IO.FileMode.Open, IO.FileAccess.Read))
+            Using fs As New IO.FileStream(caption01_file, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = (Form7.PictureBox1.Width * img.Height) / img.Width
             End Using
         Else
@@ -60,9 +62,11 @@ Partial Public Class Form1
         caption01_file = CurDir() & "\picture\1_l06.png"
         If File.Exists(caption01_file) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(caption01_file)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
 
-            Using img As Image = Image.FromStream(New IO.FileStream(caption01_file, IO.FileMode.Open, IO.FileAccess.Read))
+            Using fs As New IO.FileStream(caption01_file, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = (Form7.PictureBox1.Width * img.Height) / img.Width
             End Using
         Else
@@ -90,9 +94,11 @@ Partial Public Class Form1
         caption01_file = CurDir() & "\picture\1_l07.png"
         If File.Exists(caption01_file) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(caption01_file)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
 
-            Using img As Image = Image.FromStream(New IO.FileStream(caption01_file, IO.FileMode.Open, IO.FileAccess.Read))
+            Using fs As New IO.FileStream(caption01_file, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = (Form7.PictureBox1.Width * img.Height) / img.Width
             End Using
         Else
@@ -119,9 +125,11 @@ Partial Public Class Form1
         caption01_file = CurDir() & "\picture\1_l08.png"
         If File.Exists(caption01_file) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(caption01_file)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
 
-            Using img As Image = Image.FromStream(New IO.FileStream(caption01_file, IO.FileMode.Open, IO.FileAccess.Read))
+            Using fs As New IO.FileStream(caption01_file, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = (Form7.PictureBox1.Width * img.Height) / img.Width
             End Using
         Else
@@ -619,9 +627,11 @@ Partial Public Class Form1
 
         If File.Exists(caption01_file) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(caption01_file)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
 
-            Using img As Image = Image.FromStream(New IO.FileStream(caption01_file, IO.FileMode.Open, IO.FileAccess.Read))
+            Using fs As New IO.FileStream(caption01_file, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = (Form7.PictureBox1.Width * img.Height) / img.Width
             End Using
         Else

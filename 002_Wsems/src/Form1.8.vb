@@ -531,11 +531,13 @@ Partial Public Class Form1
 
         If IO.File.Exists(strm) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(strm)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             ' The image is opened again only to read its size. The height keeps the aspect ratio
             ' at the box's current width: width 500 with an 800x300 image gives 187.5, stored as
             ' 188.
-            Using img As Image = Image.FromStream(New IO.FileStream(strm, IO.FileMode.Open, IO.FileAccess.Read))
+            Using fs As New IO.FileStream(strm, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 'Fix height (Resize image)
                 Form7.PictureBox1.Height = (Form7.PictureBox1.Width * img.Height) / img.Width
             End Using

@@ -152,11 +152,13 @@ Partial Public Class Form2
         kfrm = 2
         If (File.Exists(filen)) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(filen)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
 
             ' The picture height keeps the image's aspect ratio at the box's current width. For
             ' example, a 300-pixel-wide box showing a 600x400 image becomes 200 pixels high.
-            Using img1 As Image = Image.FromStream(New FileStream(filen, FileMode.Open, FileAccess.Read))
+            Using fs As New FileStream(filen, FileMode.Open, FileAccess.Read), img1 As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img1.Height) / (img1.Width))
             End Using
         Else

@@ -639,11 +639,11 @@ Partial Public Class Form3
 
         If System.IO.File.Exists(basename) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Bitmap.FromFile(basename)
-            Using img As Image =
-                Image.FromStream(New FileStream(basename,
-                                                FileMode.Open,
-                                                FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New FileStream(basename, FileMode.Open, FileAccess.Read),
+                img As Image = Image.FromStream(fs)
                 ' The picture height keeps the image's aspect ratio. For example, a 300 px wide
                 ' box showing a 600×400 image becomes 200 px tall.
                 Form7.PictureBox1.Height =
@@ -677,11 +677,11 @@ Partial Public Class Form3
 
         If System.IO.File.Exists(basename) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Bitmap.FromFile(basename)
-            Using img As Image =
-                Image.FromStream(New FileStream(basename,
-                                                FileMode.Open,
-                                                FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New FileStream(basename, FileMode.Open, FileAccess.Read),
+                img As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height =
                     CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using

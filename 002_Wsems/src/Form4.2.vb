@@ -587,10 +587,12 @@ label_99:
             picPath = CurDir + "\" + "picture\4_g01.png"
             If File.Exists(picPath) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = Image.FromFile(picPath)
+                If oldImg IsNot Nothing Then oldImg.Dispose()
                 ' The picture box height follows the image's aspect ratio. For example, a width of
                 ' 300 with an 800x600 image gives a height of 225.
-                Using img As Image = Image.FromStream(New FileStream(picPath, FileMode.Open, FileAccess.Read))
+                Using fs As New FileStream(picPath, FileMode.Open, FileAccess.Read), img As Image = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
                 End Using
             Else

@@ -170,8 +170,10 @@ Partial Public Class Form4
 
         If System.IO.File.Exists(sfile) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(sfile)
-            Using imageFile As Image = Image.FromStream(New IO.FileStream(sfile, System.IO.FileMode.Open, System.IO.FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New IO.FileStream(sfile, System.IO.FileMode.Open, System.IO.FileAccess.Read), imageFile As Image = Image.FromStream(fs)
                 ' Keeps the image's aspect ratio. For example, a 300-pixel-wide box with a 600×400
                 ' image gets 300 × 400 / 600 = 200.
                 Form7.PictureBox1.Height = Form7.PictureBox1.Width * imageFile.Height / imageFile.Width

@@ -148,8 +148,10 @@ Partial Public Class Form4
         kfrm = 4
         If File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Bitmap.FromFile(path)
-            Using img As Image = Bitmap.FromStream(New FileStream(path, FileMode.Open, FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New FileStream(path, FileMode.Open, FileAccess.Read), img As Image = Bitmap.FromStream(fs)
                 Form7.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
         Else

@@ -249,8 +249,10 @@ Module Module1
             Form10.StartPosition = FormStartPosition.Manual
             Form10.Location = Form9.Location + New Size(395, 0)
             Form10.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+            Dim oldImg As Image = Form10.PictureBox1.Image
             Form10.PictureBox1.Image = Image.FromFile(png)
-            Using img As Image = Image.FromStream(New FileStream(png, FileMode.Open, FileAccess.Read))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
+            Using fs As New FileStream(png, FileMode.Open, FileAccess.Read), img As Image = Image.FromStream(fs)
                 Form10.PictureBox1.Height = CInt((Form7.PictureBox1.Width * img.Height) / img.Width)
             End Using
             Form10.Height = Form10.PictureBox1.Height + 50
