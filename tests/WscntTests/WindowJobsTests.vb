@@ -292,11 +292,19 @@ Public Class WindowJobsTests
         ed.ListBox1.SetSelected(3, True) : ed.ListBox1.SetSelected(4, True)
         ed.Rm.PerformClick()
         Assert.Equal(rows.Take(3), ed.ListBox1.Items.Cast(Of String))
+        ' A click on the header selects its block, rows shorter than 10 characters included.
+        Dim p = ed.ListBox1.GetItemRectangle(0).Location + New Size(2, 2)
+        For Each ev In {"MouseDown", "MouseUp"}
+            Raise(ed.ListBox1, ev, New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0))
+        Next
+        Assert.Equal(3, ed.ListBox1.SelectedItems.Count)
         Dim saved = Path.Combine(dir, "i_xe.out")
         Using Answer(saved)
             ed.Save.PerformClick()
         End Using
         Assert.Equal("c", IO.File.ReadAllLines(saved).Last())
+        ' The end line goes into the file only: the list stays as it was, so a later Save writes it once.
+        Assert.Equal(rows.Take(3), ed.ListBox1.Items.Cast(Of String))
         Draw(saved)
         Assert.True(Count(f.PictureBoxA.Image, 0.6, 1, Red) > 1000)
     End Sub

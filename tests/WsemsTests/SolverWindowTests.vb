@@ -142,6 +142,16 @@ Public Class SolverWindowTests
                 CType(w.Controls.Find("Transfer", True)(0), Button).PerformClick()
             End Using
             Assert.Equal(Marks(k), Now(w, Marks(k)))
+            ' A value that does not convert stops the save with its message, and nothing is written.
+            File.Delete(Path.Combine(dir, fn))
+            w.Controls.Find("TextBox_I1", True)(0).Text = "x"
+            said.Clear()
+            Using Answer(fn)
+                CType(w.Controls.Find("Save", True)(0), Button).PerformClick()
+            End Using
+            Assert.Single(said)
+            Assert.False(File.Exists(Path.Combine(dir, fn)))
+            Put(w, Marks(k))
             CType(w.Controls.Find("Button_Return", True)(0), Button).PerformClick()
         Next
     End Sub
@@ -243,18 +253,19 @@ Public Class SolverWindowTests
         Raise(f.Button_M2, "Click")
         Dim e5 As Form5 = fm.Form5
         e5.TextBox_name.Text = "Au"
-        e5.TextBox_nk.Text = "0.4" & vbTab & "1.5 2.0" & vbCrLf & "0.5  1.6   2.1" & vbCrLf
+        ' A blank row is left out, and the last row needs no line break.
+        e5.TextBox_nk.Text = "0.4" & vbTab & "1.5 2.0" & vbCrLf & vbCrLf & "0.5  1.6   2.1"
         e5.Add_nk.PerformClick()
         Assert.Equal(Si.Concat({"**      Au         2", "       0.4       1.5       2.0", "       0.5       1.6       2.1"}), Items(e5.ListBox_nk))
         said.Clear()
-        For Each n In {"", "Au"}
+        For Each n In {"", "Au", "Aluminium"}
             e5.TextBox_name.Text = n
             e5.TextBox_nk.Text = "1 1 1" & vbCrLf
             Using Answer()
                 e5.Add_nk.PerformClick()
             End Using
         Next
-        Assert.Equal({Module1.msg5_c02, Module1.msg5_c03}, said)
+        Assert.Equal({Module1.msg5_c02, Module1.msg5_c03, Module1.msg5_c04}, said)
         e5.Button_sort.PerformClick()
         Assert.Equal({"      Au         2", "      Si         1"}, Items(e5.ListBox1))
         Assert.Equal(Si, Items(e5.ListBox_nk).Skip(3))
