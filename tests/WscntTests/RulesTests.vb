@@ -1,8 +1,8 @@
 Imports System.Drawing
 Imports Wscnt
 
-' The rules Form1's jobs rest on: the *.out reader's frames and end marker, and the mended slips,
-' through Form1's default instance and its controls.
+' The rules Form1's jobs rest on: the *.out reader's frames and end marker, the overlays, the
+' origin of set c, Draw's buttons and the editor's count, through Form1's default instance.
 Public Class RulesTests
     Implements IDisposable
 
