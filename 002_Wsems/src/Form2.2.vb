@@ -386,9 +386,8 @@ Partial Public Class Form2
             ' Shell returns the process id at once without waiting for the solver; the loop below
             ' does the waiting.
             Dim pid As Long = Shell(txts, AppWinStyle.NormalFocus)
-            ' &H400 is the PROCESS_QUERY_INFORMATION access right, which is what
-            ' GetExitCodeProcess needs.
-            Dim hProc As Long = OpenProcess(&H400, True, pid)
+            ' PROCESS_QUERY_INFORMATION is the access right that GetExitCodeProcess needs.
+            Dim hProc As Long = OpenProcess(PROCESS_QUERY_INFORMATION, True, pid)
             Dim proc As Process = Process.GetProcessById(pid)
             Dim ec As Long
             Run.Enabled = False
@@ -397,10 +396,10 @@ Partial Public Class Form2
                 '' 外部アプリケーション終了チェック
                 GetExitCodeProcess(hProc, ec)
                 Application.DoEvents()
-                ' GetExitCodeProcess reports 259 (STILL_ACTIVE) while the solver is running, and
+                ' GetExitCodeProcess reports STILL_ACTIVE (259) while the solver is running, and
                 ' any other code means it has ended. The DoEvents call above keeps the form
                 ' repainting and responding during the wait.
-                If (ec <> 259) Then
+                If (ec <> STILL_ACTIVE) Then
                     Exit Do '今、StartAppアプリ実行中でない場合は、ループを抜ける
                 End If
                 ' Refresh throws once the process is gone, which also ends the wait.
@@ -413,7 +412,7 @@ Partial Public Class Form2
                 Dim owelapse = owstop - owstart
                 ' This shows whole seconds since owstart, so 75.6 s appears as "76 s".
                 Form1.TextBox1.Text = Format(owelapse.TotalSeconds, "###0") + " s"
-            Loop While (ec = 259)
+            Loop While (ec = STILL_ACTIVE)
             ' Every way out of the loop reaches this line, so the handle is always closed.
             CloseHandle(hProc)
             Run.Enabled = True

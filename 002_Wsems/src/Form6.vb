@@ -257,15 +257,14 @@ Partial Public Class Form6
                 ' DoEvents keeps the form painting during the wait. It also lets the buttons fire,
                 ' so other handlers can run before this one resumes.
                 Application.DoEvents()
-                ' 259 is the Windows STILL_ACTIVE code, which is returned while afm.exe is still
-                ' running.
-                If ExitCode <> 259 Then Exit Do
+                ' STILL_ACTIVE (259) is returned while afm.exe is still running.
+                If ExitCode <> STILL_ACTIVE Then Exit Do
                 Try
                     Proc.Refresh()
                 Catch ex As Exception
                     Exit Do
                 End Try
-            Loop While ExitCode = 259
+            Loop While ExitCode = STILL_ACTIVE
             CloseHandle(ProcHdl)
 
             Dim path As String
@@ -891,13 +890,13 @@ Partial Public Class Form6
         Do
             GetExitCodeProcess(ProcHdl, ExitCode)
             Application.DoEvents()
-            If ExitCode <> 259 Then Exit Do
+            If ExitCode <> STILL_ACTIVE Then Exit Do
             Try
                 Proc.Refresh()
             Catch ex As Exception
                 Exit Do
             End Try
-        Loop While ExitCode = 259
+        Loop While ExitCode = STILL_ACTIVE
         CloseHandle(ProcHdl)
 
         dx = CSng(Form1.TextBox_A1.Text)
