@@ -191,14 +191,14 @@ Partial Public Class Form1
         ' and the handler stops.
         If nx <= 1 Or ny <= 1 Then
             ncnt = TextBox4.Text
-            EableAllButtons()
+            EnableAllButtons()
             Return
         End If
 
         Setup1()
         ' A zero width means nothing can be drawn. The skip flag is set and the step falls back to
         ' the last requested one, never below 1.
-        If wx * wy = 0 Then kskp = 1 : ncnt = Math.Max(ncnt0, 1) : EableAllButtons() : Return
+        If wx * wy = 0 Then kskp = 1 : ncnt = Math.Max(ncnt0, 1) : EnableAllButtons() : Return
         TextBoxP1.Text = 0
         TextBoxP2.Text = 0
 
@@ -574,7 +574,7 @@ Partial Public Class Form1
                     End If
                 End If
             End If
-            EableAllButtons()
+            EnableAllButtons()
         End If
         Button_draw.ForeColor = Color.Black
         Button_draw.BackColor = SystemColors.Control

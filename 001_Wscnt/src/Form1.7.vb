@@ -60,7 +60,7 @@ Partial Public Class Form1
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Button3.ForeColor = Color.Black
-        Call EableAllButtons()
+        Call EnableAllButtons()
 
         If CheckBox1.CheckState = CheckState.Checked Then
             CheckBox1.Checked = False
@@ -88,7 +88,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub EableAllButtons()
+    Private Sub EnableAllButtons()
 
         Button_draw.Enabled = True
         Button8a.Enabled = True

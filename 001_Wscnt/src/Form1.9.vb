@@ -73,7 +73,7 @@ Partial Public Class Form1
 
         If Not File.Exists(path) Then
             MessageBox.Show(msg_c3, "Caution", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            EableAllButtons()
+            EnableAllButtons()
             Exit Sub
         End If
 
@@ -312,7 +312,7 @@ Partial Public Class Form1
                 TextBox4.Refresh()
             End If
 
-            EableAllButtons()
+            EnableAllButtons()
             Cursor.Current = System.Windows.Forms.Cursors.Default
         End If
     End Sub
@@ -362,7 +362,7 @@ Partial Public Class Form1
         ' not cleared in this handler, so it holds what the last run set.
         If (kskp = 2) Then Exit Sub
         If (kskp = 1) Then TextBox4.Refresh()
-        EableAllButtons()
+        EnableAllButtons()
         Cursor.Current = System.Windows.Forms.Cursors.Default
     End Sub
 
