@@ -470,8 +470,9 @@ Partial Public Class Form1
         Dim filename = CurDir + "\picture\1_ff00.png"
         If System.IO.File.Exists(filename) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(filename)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             ' The height keeps the image aspect ratio at the box's current width. For a 400 px
             ' wide box and an 800x600 image, the height is 400 * 600 / 800 = 300. The Double
             ' result is rounded to an Integer on assignment.
@@ -510,8 +511,9 @@ Partial Public Class Form1
         Dim filename = CurDir + "\picture\1_l00.png"
         If System.IO.File.Exists(filename) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(filename)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             Using fs As New FileStream(filename, FileMode.Open, FileAccess.Read), myImage As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = Form7.PictureBox1.Width * myImage.Height / myImage.Width
             End Using

@@ -359,8 +359,9 @@ Partial Public Class Form2
         file_path = CurDir + "\picture\" + "2_e06.png"
         If System.IO.File.Exists(file_path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(file_path)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             ' A second stream is opened only to read the image size. The height keeps the aspect
             ' ratio at the current width. For example, a 600x400 image in a 300-wide box gets a
             ' height of 200.
@@ -390,8 +391,9 @@ Partial Public Class Form2
         file_path = CurDir + "\picture\" + "2_e09.png"
         If System.IO.File.Exists(file_path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(file_path)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             Using fs As New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
@@ -417,8 +419,9 @@ Partial Public Class Form2
         file_path = CurDir + "\picture\" + "2_i01.png"
         If System.IO.File.Exists(file_path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(file_path)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             Using fs As New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
@@ -458,8 +461,9 @@ Partial Public Class Form2
         kfrm = 2
         If System.IO.File.Exists(file_path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(file_path)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             Using fs As New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
@@ -494,8 +498,9 @@ Partial Public Class Form2
         kfrm = 2
         If System.IO.File.Exists(file_path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(file_path)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             Using fs As New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
@@ -530,8 +535,9 @@ Partial Public Class Form2
         kfrm = 2
         If System.IO.File.Exists(file_path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(file_path)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             Using fs As New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
@@ -554,8 +560,9 @@ Partial Public Class Form2
         file_path = CurDir + "\picture\" + "2_i05.png"
         If System.IO.File.Exists(file_path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(file_path)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             Using fs As New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using
@@ -580,8 +587,9 @@ Partial Public Class Form2
         file_path = CurDir + "\picture\" + "2_i06.png"
         If System.IO.File.Exists(file_path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(file_path)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             Using fs As New IO.FileStream(file_path, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * img.Height / img.Width)
             End Using

@@ -19,9 +19,9 @@ Partial Public Class Form2
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
             ' This image stays on the picture box. The stream below is opened separately and only
             ' to measure the picture.
-            Dim oldImage As System.Drawing.Image = Form7.PictureBox1.Image
+            Dim oldImg As System.Drawing.Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = System.Drawing.Image.FromFile(F7)
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             Using fs As New System.IO.FileStream(F7, IO.FileMode.Open, IO.FileAccess.Read), img = Image.FromStream(fs)
                 ' The height keeps the image's aspect ratio at the box's current width. For
                 ' example, a width of 300 and an 800 x 600 image give 300 * 600 / 800 = 225. The

@@ -18,8 +18,9 @@ Partial Public Class Form2
         Dim imgpicture = CurDir & "\picture\2_g06.png"
         If IO.File.Exists(imgpicture) = True Then                               'File exists?
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom                'Stretch the image to fit the pictureBox
-            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(imgpicture)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             Using fs As New IO.FileStream(imgpicture, IO.FileMode.Open, IO.FileAccess.Read), img As Image = Image.FromStream(fs)
                 ' The height keeps the picture's aspect ratio at the box's width. Example: box
                 ' width 300, image 600 x 400 gives height 200.

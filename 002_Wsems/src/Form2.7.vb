@@ -28,9 +28,9 @@ Partial Public Class Form2
         Dim path As String = CurDir + "\picture\" + "2_e09a" + ".png"
         If File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-            Dim old As Image = Form7.PictureBox1.Image
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(path)
-            If old IsNot Nothing Then old.Dispose()
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             ' This second load only supplies the pixel size and is disposed once the height is
             ' set. The image shown is the one loaded by Image.FromFile above.
             Using fs As New FileStream(path, FileMode.Open, FileAccess.Read), bmp As Image = Image.FromStream(fs)
@@ -77,9 +77,9 @@ Partial Public Class Form2
         Dim path As String = CurDir + "\picture\" + "2_e09b" + ".png"
         If File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-            Dim old As Image = Form7.PictureBox1.Image
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(path)
-            If old IsNot Nothing Then old.Dispose()
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             Using fs As New FileStream(path, FileMode.Open, FileAccess.Read), bmp As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * bmp.Height / bmp.Width)
             End Using
@@ -126,9 +126,9 @@ Partial Public Class Form2
             kfrm = 2
             If File.Exists(path) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-                Dim old As Image = Form7.PictureBox1.Image
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = Image.FromFile(path)
-                If old IsNot Nothing Then old.Dispose()
+                If oldImg IsNot Nothing Then oldImg.Dispose()
                 Using fs As New FileStream(path, FileMode.Open, FileAccess.Read), bmp As Image = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * bmp.Height / bmp.Width)
                 End Using
@@ -194,9 +194,9 @@ Partial Public Class Form2
             path = CurDir + "\picture\" + "2_i11" + ".png"
             If File.Exists(path) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-                Dim old As Image = Form7.PictureBox1.Image
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = Image.FromFile(path)
-                If old IsNot Nothing Then old.Dispose()
+                If oldImg IsNot Nothing Then oldImg.Dispose()
                 Using fs As New FileStream(path, FileMode.Open, FileAccess.Read), bmp As Image = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * bmp.Height / bmp.Width)
                 End Using
@@ -231,9 +231,9 @@ Partial Public Class Form2
             path = CurDir + "\picture\" + "2_i12" + ".png"
             If File.Exists(path) Then
                 Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-                Dim old As Image = Form7.PictureBox1.Image
+                Dim oldImg As Image = Form7.PictureBox1.Image
                 Form7.PictureBox1.Image = Image.FromFile(path)
-                If old IsNot Nothing Then old.Dispose()
+                If oldImg IsNot Nothing Then oldImg.Dispose()
                 Using fs As New FileStream(path, FileMode.Open, FileAccess.Read), bmp As Image = Image.FromStream(fs)
                     Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * bmp.Height / bmp.Width)
                 End Using
@@ -499,9 +499,9 @@ Partial Public Class Form2
         Dim path As String = CurDir + "\picture\" + "2_e09a" + ".png"
         If File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-            Dim old As Image = Form7.PictureBox1.Image
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(path)
-            If old IsNot Nothing Then old.Dispose()
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             Using fs As New FileStream(path, FileMode.Open, FileAccess.Read), bmp As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * bmp.Height / bmp.Width)
             End Using
@@ -533,9 +533,9 @@ Partial Public Class Form2
         Dim path As String = CurDir + "\picture\" + "2_e09b" + ".png"
         If File.Exists(path) Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-            Dim old As Image = Form7.PictureBox1.Image
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Image.FromFile(path)
-            If old IsNot Nothing Then old.Dispose()
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             Using fs As New FileStream(path, FileMode.Open, FileAccess.Read), bmp As Image = Image.FromStream(fs)
                 Form7.PictureBox1.Height = CInt(Form7.PictureBox1.Width * bmp.Height / bmp.Width)
             End Using

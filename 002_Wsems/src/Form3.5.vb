@@ -28,8 +28,9 @@ Partial Public Class Form3
         Dim SizeP As Double = 0
         If System.IO.File.Exists(strFilePath) = True Then
             Form7.PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
-            If Form7.PictureBox1.Image IsNot Nothing Then Form7.PictureBox1.Image.Dispose()
+            Dim oldImg As Image = Form7.PictureBox1.Image
             Form7.PictureBox1.Image = Drawing.Image.FromFile(strFilePath)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
             ' Loads the picture a second time only to read its pixel size; the Using block
             ' disposes that copy.
             Using fs As New System.IO.FileStream(strFilePath, System.IO.FileMode.Open, System.IO.FileAccess.Read), im As Drawing.Image = Drawing.Image.FromStream(fs)
