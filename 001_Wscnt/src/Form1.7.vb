@@ -68,7 +68,7 @@ Partial Public Class Form1
             Exit Sub
         End If
 
-        ' kstp stays 0 unless Stop was clicked, so a run that ends on its own starts again from
+        ' kstp stays 0 unless Stop was pressed, so a run that ends on its own starts again from
         ' frame 1.
         If kstp = 0 Then
             TextBox4.Text = "1"

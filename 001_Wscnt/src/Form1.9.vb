@@ -512,7 +512,7 @@ Partial Public Class Form1
                 lastRectB, PictureBoxB.BackColor, _
                 FrameStyle.Dashed)
 
-            ' Needs to be drawn twice
+            ' Draw the new rectangle
             ControlPaint.DrawReversibleFrame( _
                 rect, PictureBoxB.BackColor, _
                 FrameStyle.Dashed)
@@ -574,7 +574,7 @@ Partial Public Class Form1
                 lastRectC, PictureBoxC.BackColor, _
                 FrameStyle.Dashed)
 
-            ' Needs to be drawn twice
+            ' Draw the new rectangle
             ControlPaint.DrawReversibleFrame( _
                 rect, PictureBoxC.BackColor, _
                 FrameStyle.Dashed)

@@ -110,7 +110,7 @@ Public Class Form3
         End If
 
 
-        ' Drops a last row that contains "c", such as the end line that Save appends, when pasted
+        ' Drops a last row that contains "c", such as the end line of a saved file, when pasted
         ' text ends with it.
         If ListBox1.Items.Item(ListBox1.Items.Count - 1).contains("c") Then
             ListBox1.Items.RemoveAt(ListBox1.Items.Count - 1)

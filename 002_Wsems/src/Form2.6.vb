@@ -153,7 +153,7 @@ Partial Public Class Form2
                         '---2行捨てる'
                         sr.ReadLine()
                         sr.ReadLine()
-                        ' Disposing the reader also closes the underlying FileStream fl.
+                        ' Leaving the Using blocks closes the reader and the FileStream fl, also on an error.
                         End Using
                         End Using
                     End If

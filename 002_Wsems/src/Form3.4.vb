@@ -58,7 +58,7 @@ Partial Public Class Form3
                         ' A stored value of exactly 1 means the checkbox mode. Otherwise I5a = 2 *
                         ' I5 * A1, e.g. I5 = 0.25 and A1 = 4 give "2.00". Changing Checked fires
                         ' CheckBox1_CheckedChanged, which rewrites I5 and marks the run as
-                        ' outdated.
+                        ' outdated, so I5 is read from the line again.
                         If Single.Parse(TextBox_I5.Text) = 1 Then
                             CheckBox1.Checked = True
                             TextBox_I5a.Text = "1.0"
