@@ -95,15 +95,12 @@ Public Class Form5
         Dim lineReader1 As New StringReader(TextBox_name.Text)
         mname = lineReader1.ReadLine()
         mname = mname.Trim()
-        ' A first count is taken from Lines here, and the header is rewritten below with the
-        ' number of non-blank rows actually added.
-        m = TextBox_nk.Lines.Length - 1
-        Dim cline = m.ToString("####0")
-        Dim addline = "**" + mname.PadLeft(8) + cline.PadLeft(10)
+        ' The header goes in front of the rows once they are added, with the number of non-blank
+        ' rows.
+        Dim addline As String
         Dim sp() As String
         Dim mat As String
-        ListBox_nk.Items.Insert(ListBox_nk.Items.Count, addline)
-        Dim hdr As Integer = ListBox_nk.Items.Count - 1
+        Dim hdr As Integer = ListBox_nk.Items.Count
         m = 0
 
         Dim lineReader As New StringReader(TextBox_nk.Text)
@@ -127,7 +124,7 @@ Public Class Form5
                 m += 1
             End If
         Loop
-        ListBox_nk.Items(hdr) = "**" + mname.PadLeft(8) + m.ToString("####0").PadLeft(10)
+        ListBox_nk.Items.Insert(hdr, "**" + mname.PadLeft(8) + m.ToString("####0").PadLeft(10))
 
         TextBox_nk.Text = ""
 
