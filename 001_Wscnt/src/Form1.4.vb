@@ -547,6 +547,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub TextBox7a_TextChanged(sender As Object, e As EventArgs) Handles TextBox7a.TextChanged
+        ' An empty or non-numeric TextBox4a is not carried on, as in TextBox4_TextChanged.
+        If Not IsNumeric(TextBox4a.Text) Then Exit Sub
         ' CheckBox5a has three states. Checked copies TextBox4a as it is. Indeterminate shows one
         ' more than TextBox4a, so "7" becomes "8". Unchecked keeps the typed text and leaves ncnt1
         ' unchanged.
@@ -564,6 +566,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub TextBox7b_TextChanged(sender As Object, e As EventArgs) Handles TextBox7b.TextChanged
+        If Not IsNumeric(TextBox4b.Text) Then Exit Sub
         If CheckBox5b.CheckState = CheckState.Checked Then
             TextBox7b.Text = TextBox4b.Text
             ncnt1 = TextBox4b.Text
@@ -574,6 +577,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub TextBox7c_TextChanged(sender As Object, e As EventArgs) Handles TextBox7c.TextChanged
+        If Not IsNumeric(TextBox4c.Text) Then Exit Sub
         If CheckBox5c.CheckState = CheckState.Checked Then
             TextBox7c.Text = TextBox4c.Text
             ncnt1 = TextBox4c.Text
@@ -584,8 +588,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub TextBox4a_TextChanged(sender As Object, e As EventArgs) Handles TextBox4a.TextChanged
-        ' TextBox4a is copied forward only while CheckBox6a is checked. The copy fires
-        ' TextBox7a_TextChanged, and that handler then sets ncnt1.
+        ' TextBox4a is copied forward only while it holds a number and CheckBox6a is checked.
+        ' The copy fires TextBox7a_TextChanged, and that handler then sets ncnt1.
+        If Not IsNumeric(TextBox4a.Text) Then Exit Sub
         If CheckBox6a.Checked Then
             If CheckBox5a.CheckState = CheckState.Checked Then
                 TextBox7a.Text = TextBox4a.Text

@@ -378,10 +378,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub TextBox4b_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox4b.TextChanged
+        ' Empty or non-numeric text is not carried on, as in TextBox4_TextChanged.
+        If Not IsNumeric(TextBox4b.Text) Then Exit Sub
         If CheckBox6b.Checked = True Then
             ' Checked copies the text as is. Indeterminate stores the text plus 1, added as a
-            ' number, e.g. "4" gives "5" and "4.5" gives "5.5". Non-numeric text throws here,
-            ' because this handler has no error trap.
+            ' number, e.g. "4" gives "5" and "4.5" gives "5.5".
             If CheckBox5b.CheckState = CheckState.Checked Then
                 TextBox7b.Text = TextBox4b.Text
             ElseIf CheckBox5b.CheckState = CheckState.Indeterminate Then
@@ -419,6 +420,7 @@ Partial Public Class Form1
     ''' Same mirroring rule as TextBox4b, for group c.
     ''' </summary>
     Private Sub TextBox4c_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox4c.TextChanged
+        If Not IsNumeric(TextBox4c.Text) Then Exit Sub
         If CheckBox6c.Checked = True Then
             If CheckBox5c.CheckState = CheckState.Checked Then
                 TextBox7c.Text = TextBox4c.Text

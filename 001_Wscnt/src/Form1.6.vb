@@ -124,7 +124,8 @@ Partial Public Class Form1
         ny = 0
 
         ' The file is read only while kread is 0. The requested step maps through nrr to a header
-        ' line, and the loop repeats until that line holds at least two tokens.
+        ' line, and the loop repeats until that line holds at least two tokens. Once the end marker
+        ' is read (kread 1) the file is complete, and a shorter header ends Draw.
         Do
             If kread = 0 Then Read()
             ncnt = TextBox4.Text
@@ -145,6 +146,7 @@ Partial Public Class Form1
                     k += 1
                 End If
             Next token
+            If k <= 1 And kread = 1 Then ncnt = TextBox4.Text : EnableAllButtons() : Return
         Loop Until k > 1 Or ncnt >= mcnt
 
         ' ly is read before the swap, so it always holds the file's own second count, whatever the
@@ -447,7 +449,12 @@ Partial Public Class Form1
                         k += 1
                     End If
                 Next token
+                ' Read1 reads the file once and does not wait, so a header with fewer than two
+                ' tokens leaves the comparison out, as a grid under two cells does below.
+                If k <= 1 Then path1 = "" : Exit Do
             Loop Until k > 1 Or ncnt1 >= mcnt1
+        End If
+        If path1 <> "" Then
             ly1 = CInt(ListBox1.Items(1))
             If CheckBox1g.Checked = True Then
                 Dim y As String

@@ -582,8 +582,9 @@ Partial Public Class Form1
 
             End If
 
-            ' And binds tighter than Or, so each panel's label test pairs with its own CheckBox6.
-            If (Label1a.BackColor = Color.FromArgb(255, 192, 192) And CheckBox6a.Checked = True) Or Label1b.BackColor = Color.FromArgb(255, 192, 192) And CheckBox6b.Checked = True Or Label1c.BackColor = Color.FromArgb(255, 192, 192) And CheckBox6c.Checked = True Then
+            ' And binds tighter than Or, so each panel's label test pairs with its own CheckBox6. An
+            ' empty path1 (no file, or one left out by Draw) draws no overlay.
+            If path1 <> "" And ((Label1a.BackColor = Color.FromArgb(255, 192, 192) And CheckBox6a.Checked = True) Or Label1b.BackColor = Color.FromArgb(255, 192, 192) And CheckBox6b.Checked = True Or Label1c.BackColor = Color.FromArgb(255, 192, 192) And CheckBox6c.Checked = True) Then
 
                 ' From here f holds the overlay's raw values, not the main frame. The main frame's
                 ' values survive only in fd, which was copied above.

@@ -90,6 +90,50 @@ Public Class RulesTests
         Assert.True(Count(f.PictureBoxA.Image, Function(c) c.R > 200 And c.G > 200 And c.B < 80) > 20)
     End Sub
 
+    ' Draw on this thread; when it has not come back after 5 s, unstick ends the wait.
+    Private Function Drawn(frame As String, unstick As Action) As Boolean
+        Dim done = False
+        Dim dog = Threading.Tasks.Task.Run(Sub() If Not Threading.SpinWait.SpinUntil(Function() done, 5000) Then unstick())
+        Try
+            Draw(frame)
+        Catch ex As Threading.ThreadAbortException
+            Threading.Thread.ResetAbort()
+        End Try
+        done = True
+        dog.Wait()
+        Return f.Button_draw.Enabled
+    End Function
+
+    <Fact>
+    Sub A_header_of_under_two_values_ends_Draw_and_leaves_a_comparison_out()
+        Dim t = Threading.Thread.CurrentThread, cmp = Path.Combine(dir, "cmp.out")
+        IO.File.WriteAllText(data, "3" & vbLf & "c" & vbLf)
+        Assert.True(Drawn("1", AddressOf t.Abort))
+        IO.File.WriteAllText(data, F1 & "c" & vbLf)
+        IO.File.WriteAllText(cmp, "3" & vbLf & "c" & vbLf)
+        f.RadioButton5.Checked = True
+        f.ComboBox1.Text = "Yellow"
+        f.TextBox6a.Text = cmp
+        f.CheckBox6a.Checked = True
+        Assert.True(Drawn("1", Sub() IO.File.WriteAllText(cmp, F1 & "c" & vbLf)))
+        Assert.Equal(0, Count(f.PictureBoxA.Image, Function(c) c.R > 200 And c.G > 200 And c.B < 80))
+    End Sub
+
+    <Fact>
+    Sub A_cleared_page_box_is_not_carried_to_its_overlay_page()
+        Dim shown = {f.CheckBox6a, f.CheckBox6b, f.CheckBox6c}, ahead = {f.CheckBox5a, f.CheckBox5b, f.CheckBox5c}
+        For i = 0 To 2
+            shown(i).Checked = True
+            ahead(i).CheckState = CheckState.Indeterminate
+            Dim page = {f.TextBox4a, f.TextBox4b, f.TextBox4c}(i), overlay = {f.TextBox7a, f.TextBox7b, f.TextBox7c}(i)
+            page.Text = ""
+            overlay.Text = "3"
+            Assert.Equal("3", overlay.Text)
+            page.Text = "4"
+            Assert.Equal("5", overlay.Text)
+        Next
+    End Sub
+
     <Fact>
     Sub Set_c_places_its_origin_as_set_a_does()
         IO.File.WriteAllText(data, F1 & "c" & vbLf)
