@@ -60,6 +60,7 @@ Partial Public Class Form3
             fn2 = CurDir + "\wsr.dat"
             Path.GetFileName(fn2)
             sw = New StreamWriter(fn2, False, System.Text.Encoding.GetEncoding("shift_jis"))
+            Try
 
             str8 = "** wsr.dat"
             wfile = str8
@@ -70,7 +71,7 @@ Partial Public Class Form3
             str1 = TextBox_G1.Text
             ' "##0.0###" always gives at least one decimal and at most four. For example, 2
             ' becomes "2.0" and 0.123456 becomes "0.1235". CSng throws on empty or non-numeric
-            ' text, which ends the click handler.
+            ' text, which closes wsr.dat, gives the draw button back and ends the click handler.
             str1 = CSng(str1).ToString("##0.0###").Trim
             str2 = TextBox_G2.Text
             str2 = CSng(str2).ToString("##0.0###").Trim
@@ -175,7 +176,13 @@ Partial Public Class Form3
             wfile = wfile & vbCrLf & sa0
 
             sw.WriteLine(wfile)
-            sw.Close()
+            Catch
+                Form1.Button_draw.Enabled = True
+                Cursor.Current = Cursors.Default
+                Throw
+            Finally
+                sw.Close()
+            End Try
 
             tk = CSng(Form1.TextBox_A1.Text)
             xk = CSng(Form1.TextBox_A2.Text)

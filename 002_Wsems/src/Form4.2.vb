@@ -56,13 +56,14 @@ Partial Public Class Form4
         add_path = CurDir + "\" + "wsb.dat"
         fn2 = Path.GetFileName(add_path)
         Dim writer As StreamWriter = New StreamWriter(add_path, False, Encoding.GetEncoding("shift_jis"))
+        Try
         r = "** wsb.dat"
         r0 = r
         r = "*      ncy(>0)    wb(um)   kfl(0,1)  kot        ms       ity"
         r0 = r0 & vbCrLf & r
         r = NumericUpDown_G1.Text
         ' Each field must convert with CInt or CSng. Text that does not convert throws before the
-        ' file is complete.
+        ' file is complete; wsb.dat is then closed and the draw button given back.
         r1 = CInt(r).ToString("#0").Trim
         c = TextBox_G2.Text
         ' "##0.0###" always keeps one integer and one decimal digit and at most four decimals. For
@@ -147,7 +148,13 @@ Partial Public Class Form4
         ' the stx/sty line.
         r0 = r0 & vbCrLf & sa0
         writer.WriteLine(r0)
-        writer.Close()
+        Catch
+            Form1.Button_draw.Enabled = True
+            Cursor.Current = Cursors.Default
+            Throw
+        Finally
+            writer.Close()
+        End Try
 
         Dim stpy As Single
         Dim stpx As Single

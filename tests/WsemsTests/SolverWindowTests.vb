@@ -103,6 +103,12 @@ Public Class SolverWindowTests
         For k = 0 To 2
             Dim w As Form = Open(k), t0 = DateTime.Now
             Put(w, Marks(k))
+            ' A value that does not convert stops the run and gives the draw button back.
+            Dim s1 As String = f.TextBox_S1.Text
+            f.TextBox_S1.Text = "x"
+            Assert.Throws(Of InvalidCastException)(Sub() CType(w.Controls.Find("Run", True)(0), Button).PerformClick())
+            Assert.True(f.Button_draw.Enabled)
+            f.TextBox_S1.Text = s1
             CType(w.Controls.Find("Run", True)(0), Button).PerformClick()
             Assert.True((DateTime.Now - t0).TotalSeconds > 1.4)
             Assert.Matches("^\d+ s$", f.TextBox1.Text)
