@@ -723,7 +723,7 @@ Partial Public Class Form6
     End Sub
 
     Private Sub ListBox1_Click(sender As Object, e As EventArgs) Handles ListBox1.Click
-        If ListBox1.Items.Count = 0 Then Exit Sub
+        If ListBox1.Items.Count = 0 Or ListBox1.SelectedIndex = -1 Then Exit Sub
 
         ListBox_sb.SelectedIndex = -1
 
@@ -807,6 +807,9 @@ Partial Public Class Form6
         fnems = CurDir + "\wsems.dat"
         Dim fnweems = System.IO.Path.GetFileName(fnems)
         Dim swems = New System.IO.StreamWriter(fnems, False, System.Text.Encoding.GetEncoding("shift_jis"))
+        ' A size on Form1 that does not convert throws below. wsems.dat is then closed and the
+        ' full sub.dat written back before the error goes on.
+        Try
 
         clm1 = "*      wdx(um)   wdy(um)   dxy(um)    dz(um)"
         swems.WriteLine(clm1)
@@ -931,9 +934,12 @@ Partial Public Class Form6
         ' this.
         exeProcess = Microsoft.VisualBasic.Shell("""" + CurDir + "\wscnt.exe"" sub 0 " + clm7 + " " + CStr(kuse), AppWinStyle.NormalFocus)
 
+        Finally
+        swems.Close()
         Dim swRestore = New System.IO.StreamWriter(fn, False, System.Text.Encoding.GetEncoding("shift_jis"))
         swRestore.Write(clm6)
         swRestore.Close()
+        End Try
 
         Form1.Button_draw.BackColor = System.Drawing.Color.FromArgb(255, 192, 192)
         ' kfrm picks which form's Run button is marked. A value of 6, set by the help popups here,

@@ -383,9 +383,17 @@ Public Class SolverWindowTests
             e6.Open.PerformClick()
         End Using
         Assert.Equal(lines, Items(e6.ListBox_sb))
-        ' Draw: the chosen block alone through ems.exe, then Wscnt; sub.dat is left as it was.
+        ' A click on the block list with no block chosen does nothing.
+        e6.ListBox1.SelectedIndex = -1
+        Raise(e6.ListBox1, "Click")
+        ' Draw: the chosen block alone through ems.exe, then Wscnt; sub.dat is left as it was, also
+        ' when a size on Form1 does not convert.
         e6.ListBox1.SelectedIndex = 0
         Raise(e6.ListBox1, "Click")
+        f.TextBox_A3.Text = "x"
+        Assert.Throws(Of InvalidCastException)(Sub() e6.Button_draw.PerformClick())
+        Assert.Equal(lines, File.ReadAllLines(sb))
+        f.TextBox_A3.Text = "0.1"
         e6.Button_draw.PerformClick()
         Assert.Equal("sub 0 5 " & Module1.kuse, Wscnt())
         Assert.Equal(lines, File.ReadAllLines(sb))
